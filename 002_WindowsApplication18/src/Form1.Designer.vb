@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents tabControl As System.Windows.Forms.TabControl
+    Private WithEvents tabPageAbilities As System.Windows.Forms.TabPage
+    Private WithEvents groupBoxMotion As System.Windows.Forms.GroupBox
+    Private WithEvents comboBoxGoalCeleb2 As System.Windows.Forms.ComboBox
+    Private WithEvents comboBoxGoalCeleb1 As System.Windows.Forms.ComboBox
+    Private WithEvents labelGoalCeleb1 As System.Windows.Forms.Label
+    Private WithEvents labelDropKickStyle As System.Windows.Forms.Label
+    Private WithEvents labelGoalCelebration2 As System.Windows.Forms.Label
+    Private WithEvents labelPenaltyStyle As System.Windows.Forms.Label
+    Private WithEvents labelDribbleStyle As System.Windows.Forms.Label
+    Private WithEvents comboBoxDKStyle As System.Windows.Forms.ComboBox
+    Private WithEvents comboBoxDribbleStyle As System.Windows.Forms.ComboBox
+    Private WithEvents labelFKStyle As System.Windows.Forms.Label
+    Private WithEvents comboBoxFKStyle As System.Windows.Forms.ComboBox
+    Private WithEvents comboBoxPKStyle As System.Windows.Forms.ComboBox
+    Private WithEvents groupBoxposition As System.Windows.Forms.GroupBox
+    Private WithEvents checkBoxPosAM As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosDM As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosCF As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosSM As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosSB As System.Windows.Forms.CheckBox
+    Private WithEvents labelRegPos As System.Windows.Forms.Label
+    Private WithEvents comboBoxRegPosition As System.Windows.Forms.ComboBox
+    Private WithEvents checkBoxPosSS As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosCM As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosCB As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosWF As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosWB As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosSW As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPosGK As System.Windows.Forms.CheckBox
+    Private WithEvents groupBoxSpecial As System.Windows.Forms.GroupBox
+    Private WithEvents checkBox1on1Stopper As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPenaltyStopper As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxDLineControl As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxCovering As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxSliding As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxMarking As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxOutside As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox1TouchPass As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPenalties As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxLongThrow As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxCentre As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxSide As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxMidleShooting As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxLines As System.Windows.Forms.CheckBox
+    Private WithEvents checkBoxPostPlayer As System.Windows.Forms.CheckBox
+    Private WithEvents checkBox1on1Scoring As System.Windows.Forms.CheckBox
+End Class
