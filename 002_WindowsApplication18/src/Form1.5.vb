@@ -490,10 +490,11 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' From 0 the bar takes 50 ticks to reach 100, and then it starts again at 0. For example, 98
-    ''' goes to 100 and is reset to 0 on the same tick.
+    ''' goes to 100 and is reset to 0 on the same tick. A bar OpenOF left full stays within its
+    ''' Maximum and is reset the same way.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ProgressBar1.Value += 2
+        ProgressBar1.Value = Math.Min(ProgressBar1.Value + 2, 100)
         If ProgressBar1.Value >= 100 Then
             ProgressBar1.Value = 0
         End If

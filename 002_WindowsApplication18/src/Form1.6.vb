@@ -493,9 +493,13 @@ Partial Public Class Form1
     ''' (k Mod 341) * 2 within that league. For example, index 341 is the first France record, read
     ''' from 2774882.
     ''' </summary>
-    Private Sub ButtonRefreshTeams_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonRefreshTeams.Click
+    Private Sub ButtonRefreshTeams_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonRefreshTeams.Click, loadTeamsButton.Click
         listBoxTeamList.Items.Clear()
         listBoxTeams2.Items.Clear()
+
+        ' As in OpenOF, the lists are held between BeginUpdate and EndUpdate while 2046 names go in.
+        listBoxTeamList.BeginUpdate()
+        listBoxTeams2.BeginUpdate()
 
         ' Each block re-reads the whole file into playerArray and does not depend on the others.
         ' The order of the six blocks alone fixes the order of the combined list.
@@ -626,6 +630,9 @@ Partial Public Class Form1
         checkBoxSelectItaly.Checked = False
         checkBoxSelectSpain.Checked = False
         checkBoxSelectPortugal.Checked = False
+
+        listBoxTeamList.EndUpdate()
+        listBoxTeams2.EndUpdate()
 
         ' With 2046 entries, index 0 is valid in both lists. Unlike the single-league loads, this
         ' also selects the first entry of listBoxTeams2.

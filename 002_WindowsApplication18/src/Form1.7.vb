@@ -25,7 +25,7 @@ Partial Public Class Form1
     ''' Loads the edit file chosen by the user, then fills the player, league, team, age, face,
     ''' hair, boots, chant and stadium lists from fixed offsets, and enables the editing panels.
     ''' </summary>
-    Private Sub OpenOFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenOFToolStripMenuItem.Click
+    Private Sub OpenOFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenOFToolStripMenuItem.Click, OFLadenToolStripMenuItem.Click
 
         Dim ofdlg As New OpenFileDialog()
         ofdlg.Filter = "Bin-File (PES2010_EDIT.bin)|PES2010_EDIT.bin"
@@ -84,6 +84,12 @@ Partial Public Class Form1
         Me.listBoxLeagues.Items.Clear()
         Me.listboxPLayerDefault.Items.Clear()
         Me.comboBoxPlayerAuswahl.Text = "Default Player Order"
+        ' Under Mono a list box lays out all its items again on every Add unless it is between
+        ' BeginUpdate and EndUpdate, which makes loading thousands of entries take hours.
+        Dim loadedLists As ListBox() = {listBoxPlayerList, listboxPLayerDefault, listBoxSortetAlphaPlayer, listBoxLeagues,
+            listBoxTeams2, listBoxPlayerAge, listBoxPlayerID, listBoxFaces, listBoxHair, listBoxBoots, listBoxTeamsShort,
+            listBoxTeamID, ListBoxLoadChants, listBoxHomeStadium}
+        Array.ForEach(loadedLists, Sub(list) list.BeginUpdate())
 
         playerArray = File.ReadAllBytes(ofdlg.FileName)
         Dim c As PESLib.Player.BasicSettings
@@ -155,7 +161,7 @@ Partial Public Class Form1
             lop.oneononescoring = p5.Scoring1on1
             lop.postplayer = p5.PostPlayer()
             lop.lines = p5.DFPositioning()
-            lop.midleshoot = p5.PostPlayer()
+            lop.midleshoot = p5.LongShooting()
             lop.side = p5.Side()
             lop.centre = p5.Centre()
             lop.penalties = p5.Penalties()
@@ -240,7 +246,7 @@ Partial Public Class Form1
             Dim p3 As PESLib.Player.PlayerName = New PESLib.Player.PlayerName()
 
             lop.LeagueName = p3.Name()
-
+            _ListOfLeagues.Add(lop)
 
             Me.listBoxLeagues.Items.Add(p3.Name)
             Math.Max(System.Threading.Interlocked.Increment(x), x - 1)
@@ -358,6 +364,14 @@ Partial Public Class Form1
         ' The reader is closed here so the file is not held open while the user edits.
         bin.Close()
 
+        ' The face and hair pickers offer each value the file uses once.
+        Me.comboBoxFaces.Items.Clear()
+        Me.comboBoxFaces.Items.AddRange(Me.listBoxFaces.Items.Cast(Of Object)().Distinct().ToArray())
+        Me.comboBoxHair.Items.Clear()
+        Me.comboBoxHair.Items.AddRange(Me.listBoxHair.Items.Cast(Of Object)().Distinct().ToArray())
+
+        Array.ForEach(loadedLists, Sub(list) list.EndUpdate())
+
         ' An empty list makes SelectedIndex = 0 throw. The Catch discards that exception, and any
         ' assignment after the failing one in this block is skipped.
         Try
@@ -415,7 +429,7 @@ Partial Public Class Form1
     ''' Writes the edited names, physique, abilities, positions and motion values from
     ''' _ListOfPlayers back into the loaded file, then writes the age of the selected player.
     ''' </summary>
-    Private Sub ButtonSaveOFNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveOFNew.Click
+    Private Sub ButtonSaveOFNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveOFNew.Click, SaveOFToolStripMenuItem.Click, SaveToolStripMenuItem.Click, ButtonSavePlayerOF.Click
 
         ' When no file has been loaded, there is nothing to write, so the handler returns.
         If _ListOfPlayers.Count = 0 Then
@@ -587,8 +601,8 @@ Partial Public Class Form1
             p5.PostPlayer = player.postplayer
 
 
-            p5.DFPositioning = player.positioning
-            p5.PostPlayer = player.postplayer
+            p5.DFPositioning = player.lines
+            p5.LongShooting = player.midleshoot
 
             p5.Side = player.side
             p5.Centre = player.centre
@@ -733,8 +747,8 @@ Partial Public Class Form1
             p5.PostPlayer = player.postplayer
 
 
-            p5.DFPositioning = player.positioning
-            p5.PostPlayer = player.postplayer
+            p5.DFPositioning = player.lines
+            p5.LongShooting = player.midleshoot
 
             p5.Side = player.side
             p5.Centre = player.centre
