@@ -46,13 +46,48 @@ Public Module Ui
         For Each leftover In Directory.GetFiles(temp, "*.bin*")
             File.Delete(leftover)
         Next
-        Dim pathVariable = Environment.GetEnvironmentVariable("PATH")
-        If Not pathVariable.StartsWith(Application.StartupPath & ":") Then
-            Environment.SetEnvironmentVariable("PATH", Application.StartupPath & ":" & pathVariable)
-        End If
+        PutZlibtoolOnPath()
         Dim editor As New Form1()
         editor.Show()
         Return editor
+    End Function
+
+    ''' <summary>The zlibtool stand-in lies in Temp; the editor finds it on PATH, as reg.bat sets it.</summary>
+    Public Sub PutZlibtoolOnPath()
+        Dim folder = Path.Combine(Application.StartupPath, "Temp")
+        Dim pathVariable = Environment.GetEnvironmentVariable("PATH")
+        If Not pathVariable.StartsWith(folder & ":") Then
+            Environment.SetEnvironmentVariable("PATH", folder & ":" & pathVariable)
+        End If
+    End Sub
+
+    ''' <summary>Runs the zlibtool stand-in in a folder, as the editor does.</summary>
+    Public Sub Zlibtool(ByVal folder As String, ByVal arguments As String)
+        Dim program = Path.Combine(Application.StartupPath, "Temp", "zlibtool.exe")
+        Dim tool = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo(program, arguments) With {.WorkingDirectory = folder})
+        tool.WaitForExit()
+    End Sub
+
+    ''' <summary>Writes the data packed by the zlibtool stand-in under the given name.</summary>
+    Public Function WritePacked(ByVal folder As String, ByVal name As String, ByVal data As Byte()) As String
+        Dim packed = Path.Combine(folder, name)
+        File.WriteAllBytes(packed, data)
+        Zlibtool(folder, name)
+        File.Delete(packed)
+        File.Move(packed & ".zlib", packed)
+        Return packed
+    End Function
+
+    ''' <summary>A packed file's contents, unpacked by the zlibtool stand-in in a folder of its own.</summary>
+    Public Function ReadPacked(ByVal packed As String) As Byte()
+        Dim folder = TempFolder()
+        File.Copy(packed, Path.Combine(folder, "packed.bin"))
+        Zlibtool(folder, "packed.bin -d")
+        Return File.ReadAllBytes(Path.Combine(folder, "packed.bin.unzlib"))
+    End Function
+
+    Public Function TextAt(ByVal data As Byte(), ByVal offset As Integer, ByVal length As Integer) As String
+        Return Text.Encoding.UTF8.GetString(data, offset, length).Split(ControlChars.NullChar)(0)
     End Function
 
     ''' <summary>Opens an edit file through File > Open OF, answering the dialog with its path.</summary>
@@ -62,10 +97,13 @@ Public Module Ui
         End Using
     End Sub
 
+    ''' <summary>Brings a tab page to the front, and the page that holds its tab control.</summary>
     Public Sub ShowTab(ByVal editor As Form1, ByVal page As String)
-        Dim tab = Part(Of TabPage)(editor, page)
-        DirectCast(tab.Parent, TabControl).SelectedTab = tab
-        If TypeOf tab.Parent.Parent Is TabPage Then ShowTab(editor, tab.Parent.Parent.Name)
+        Dim tab As Control = Part(Of TabPage)(editor, page)
+        While TypeOf tab Is TabPage
+            DirectCast(tab.Parent, TabControl).SelectedTab = DirectCast(tab, TabPage)
+            tab = tab.Parent.Parent
+        End While
         Application.DoEvents()
     End Sub
 

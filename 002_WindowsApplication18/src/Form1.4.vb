@@ -15,7 +15,7 @@ Partial Public Class Form1
     ''' per-language blocks on the .unzlib file, recompress it, replace the user's file, then write
     ''' the home stadium byte.
     ''' </summary>
-    Private Sub ButtonSaveTeamDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveTeamDB.Click
+    Private Sub ButtonSaveTeamDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveTeamDB.Click, ButtonSaveBanner_11.Click
 
 
         'Open File | Browse Dialog only show bin files
@@ -58,7 +58,7 @@ Partial Public Class Form1
             Dim proc23 As New Process
             ' wenn der dos befehl in einem bestimmten Verzeichniss ausgeführt
             ' werden soll kann dies so angegeben werden.
-            proc23.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+            proc23.StartInfo.WorkingDirectory = Application.StartupPath & "/Temp/"
             proc23.StartInfo.FileName = "zlibtool.exe"
             ' The -d switch decompresses. All following blocks read the result from Temp under the
             ' name unnamed_11.bin.unzlib, so the tool must produce exactly that name.
@@ -1057,7 +1057,7 @@ Partial Public Class Form1
             Dim proc24 As New Process
             ' wenn der dos befehl in einem bestimmten Verzeichniss ausgeführt
             ' werden soll kann dies so angegeben werden.
-            proc24.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+            proc24.StartInfo.WorkingDirectory = Application.StartupPath & "/Temp/"
             ' This step runs whether or not any language box is checked. With none checked, the
             ' decompressed data goes back without any block having rewritten it.
             proc24.StartInfo.FileName = "zlibtool.exe"
@@ -1077,13 +1077,13 @@ Partial Public Class Form1
             '===================================
 
             'del paste backup file
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./Temp/unnamed_11.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_11.bin")
 
             'delete unzlib file
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./Temp/unnamed_11.bin.unzlib")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_11.bin.unzlib")
 
             'zlib file have path to unzlib file so rename him
-            My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_11.bin.unzlib.zlib", "unnamed_11.bin")
+            My.Computer.FileSystem.RenameFile(Application.StartupPath & "/Temp/unnamed_11.bin.unzlib.zlib", "unnamed_11.bin")
 
             '===============================================================
             '===============================================================
@@ -1093,7 +1093,7 @@ Partial Public Class Form1
             ' MoveFile does not overwrite by default, which is why the user's file is deleted
             ' first. Between the two calls the chosen path holds no file. If the move throws, the
             ' data remains only in Temp.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_11.bin", TextBoxTeamPath.Text.ToString)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "/Temp/unnamed_11.bin", TextBoxTeamPath.Text.ToString)
 
             '===============================================================
             '===============================================================

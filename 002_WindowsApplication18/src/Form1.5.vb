@@ -161,7 +161,7 @@ Partial Public Class Form1
     ''' Copies player records out of the temporary database and back again, writes the file, and
     ''' then writes the age of the selected player.
     ''' </summary>
-    Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
+    Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click, ButtonSavePlayerOnlineDB.Click
         ' An empty list leaves the temporary database untouched.
         If _ListOfPlayers.Count = 0 Then Exit Sub
 
@@ -480,9 +480,8 @@ Partial Public Class Form1
 
             ' CType to Byte throws if the text is not numeric or is outside 0 to 255.
             Dim age = CType(textBoxAge.Text, Byte)
-            ' age - 15 is an Integer, so Write puts four bytes here, starting at this position.
-            ' For example, an age of 25 writes 10, and an age under 15 writes a negative number.
-            bw.Write(age - 15)
+            ' One byte, as the OF save writes it: an age of 25 writes 10, and 14 writes 255.
+            bw.Write(CByte((age - 15) And &HFF))
 
         Next
         bw.Close()

@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' replaces the chosen file, and a stadium byte is written into it. Every step waits for the
     ''' previous one, because each step reads the file the previous one left behind.
     ''' </summary>
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1973.Click
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1973.Click, ButtonSaveBanner_1973.Click, ButtonSaveChants1973.Click, ButtonSaveChants19731.Click
         Dim Brushwriter As System.IO.BinaryWriter
         Dim dlg As New OpenFileDialog 'OpenFileDialog-Objekt erstellen
 
@@ -46,7 +46,7 @@ Partial Public Class Form1
             My.Computer.FileSystem.CopyFile(ChantsPathTextBox.Text.ToString, Application.StartupPath + "/Temp/unnamed_1973.bin")
 
             Dim extract As New System.Diagnostics.Process
-            extract.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
+            extract.StartInfo.WorkingDirectory = Application.StartupPath + "/Temp/"
             extract.StartInfo.FileName = "zlibtool.exe"
             ' -d unpacks. The edits below read unnamed_1973.bin.unzlib, so this run is expected to
             ' leave that file in Temp.
@@ -778,7 +778,7 @@ Partial Public Class Form1
             End If
 
             Dim compress As New System.Diagnostics.Process
-            compress.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
+            compress.StartInfo.WorkingDirectory = Application.StartupPath + "/Temp/"
             compress.StartInfo.FileName = "zlibtool.exe"
             ' Without -d the tool packs, and the rename below expects its output to be
             ' unnamed_1973.bin.unzlib.zlib.
@@ -790,19 +790,19 @@ Partial Public Class Form1
 
             ' The old Temp copy has to go first, because RenameFile throws when a file with the
             ' new name already exists.
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_1973.bin")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath + "/Temp/unnamed_1973.bin")
 
-            My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_1973.bin.unzlib")
+            My.Computer.FileSystem.DeleteFile(Application.StartupPath + "/Temp/unnamed_1973.bin.unzlib")
 
             ' RenameFile takes only the new file name, so the file stays in Temp.
-            My.Computer.FileSystem.RenameFile(Application.StartupPath + "./Temp/unnamed_1973.bin.unzlib.zlib", "unnamed_1973.bin")
+            My.Computer.FileSystem.RenameFile(Application.StartupPath + "/Temp/unnamed_1973.bin.unzlib.zlib", "unnamed_1973.bin")
 
             ' MoveFile below is called without overwrite and throws if the target exists, so the
             ' chosen file is deleted first. From here until the move completes, the repacked file
             ' in Temp is the only copy of the data.
             My.Computer.FileSystem.DeleteFile(ChantsPathTextBox.Text.ToString())
 
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1973.bin", ChantsPathTextBox.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "/Temp/unnamed_1973.bin", ChantsPathTextBox.Text.ToString())
 
             ' FileMode.Open requires the file to exist and writes over bytes in place without
             ' changing the file length. At this point the file is the repacked one just moved
