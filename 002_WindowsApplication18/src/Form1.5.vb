@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' record in the file named in FilePathTextBox. Each code is three 5-bit binary fields followed
     ''' by a trailing "1", which gives 16 characters when every field is exactly five digits long.
     ''' </summary>
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click, ButtonSaveRadarDB.Click
         ' FileMode.Open needs the file to exist and throws if it does not. The file is opened
         ' before any of the conversions below run.
         Dim binr As New BinaryWriter(File.Open(FilePathTextBox.Text, FileMode.Open))
