@@ -96,4 +96,19 @@ Public Module EditFiles
         Return target
     End Function
 
+    ''' <summary>A PES2010.exe whose 40 stadium records (64 bytes from 5431296) are named "Stadium s".</summary>
+    Public Function WriteExe(ByVal folder As String) As String
+        Dim exe(5431296 + 40 * 64 - 1) As Byte
+        For s = 0 To 39
+            Dim n = s
+            Patch(exe, 5431296 + s * 64, 64, Sub()
+                                                 Dim name As New PlayerName()
+                                                 name.Name = "Stadium " & n
+                                             End Sub)
+        Next
+        Dim target = Path.Combine(folder, "PES2010.exe")
+        File.WriteAllBytes(target, exe)
+        Return target
+    End Function
+
 End Module

@@ -78,16 +78,7 @@ Public Class TeamsTests
     Public Sub ARenamedStadiumIsSavedIntoTheExeAndTheHomeStadiumPickersFillTheBox()
         Ui.Run(Sub()
                    Dim folder = TempFolder()
-                   Dim exe(5431296 + 40 * 64 - 1) As Byte
-                   For s = 0 To 39
-                       Dim n = s
-                       Patch(exe, 5431296 + s * 64, 64, Sub()
-                                                            Dim name As New PlayerName()
-                                                            name.Name = "Stadium " & n
-                                                        End Sub)
-                   Next
-                   Dim exePath = Path.Combine(folder, "PES2010.exe")
-                   File.WriteAllBytes(exePath, exe)
+                   Dim exePath = WriteExe(folder)
                    For round = 1 To 2
                        Using editor = StartEditor()
                            OpenEditFile(editor, WriteEditFile(folder))

@@ -3154,6 +3154,7 @@ Partial Class Form1
         Me.Lv.Size = New Size(710, 600)
         Me.Lv.View = View.Details
         Me.Lv.FullRowSelect = True
+        Me.Lv.MultiSelect = False
         Me.Lv.ContextMenuStrip = Me.ContextMenuStrip1
         '
         'Column1
