@@ -30,13 +30,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub textBoxTeamsRename_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxTeamsRename.TextChanged
-        If listBoxTeamList.SelectedIndex < 0 Then Return
-        listBoxTeamList.Items(listBoxTeamList.SelectedIndex) = textBoxTeamsRename.Text
+        KeepSelected(listBoxTeamList, textBoxTeamsRename.Text)
     End Sub
 
     Private Sub textBoxTeamsShortRename_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxTeamsShortRename.TextChanged
-        If listBoxTeamsShort.SelectedIndex < 0 Then Return
-        listBoxTeamsShort.Items(listBoxTeamsShort.SelectedIndex) = textBoxTeamsShortRename.Text
+        KeepSelected(listBoxTeamsShort, textBoxTeamsShortRename.Text)
     End Sub
 
     ''' <summary>Selects the same team in listBoxTeamList, once both lists hold it.</summary>
@@ -73,10 +71,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub textBoxLeagues_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxLeagues.TextChanged
-        Dim x As Integer = listBoxLeagues.SelectedIndex
-        If x < 0 Then Return
-        listBoxLeagues.Items(x) = textBoxLeagues.Text
-        _ListOfLeagues(x).LeagueName = textBoxLeagues.Text
+        KeepSelected(listBoxLeagues, textBoxLeagues.Text)
+        If listBoxLeagues.SelectedIndex >= 0 Then _ListOfLeagues(listBoxLeagues.SelectedIndex).LeagueName = textBoxLeagues.Text
     End Sub
 
     Private Sub listboxLeague1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listboxLeague1.SelectedIndexChanged
@@ -125,8 +121,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub textBoxStadium_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxStadium.TextChanged
-        If listBoxStadium.SelectedIndex < 0 Then Return
-        listBoxStadium.Items(listBoxStadium.SelectedIndex) = textBoxStadium.Text
+        KeepSelected(listBoxStadium, textBoxStadium.Text)
     End Sub
 
     Private Sub checkBoxStadium_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxStadium.CheckedChanged

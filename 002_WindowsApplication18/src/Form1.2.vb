@@ -153,10 +153,14 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>Writes a box's text into the list's selected entry; with none selected there is nothing to keep.</summary>
+    Private Sub KeepSelected(ByVal list As ListBox, ByVal text As String)
+        If list.SelectedIndex >= 0 Then list.Items(list.SelectedIndex) = text
+    End Sub
+
     ''' <summary>The age box keeps listBoxPlayerAge's selected entry; the saves read the box.</summary>
     Private Sub textBoxAge_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxAge.TextChanged
-        If listBoxPlayerAge.SelectedIndex < 0 Then Return
-        listBoxPlayerAge.Items(listBoxPlayerAge.SelectedIndex) = textBoxAge.Text
+        KeepSelected(listBoxPlayerAge, textBoxAge.Text)
     End Sub
 
     ''' <summary>Selects the picked player in listBoxPlayerList; both lists hold every record in order.</summary>
@@ -193,14 +197,12 @@ Partial Public Class Form1
 
     ''' <summary>The face picker keeps listBoxFaces' selected entry.</summary>
     Private Sub comboBoxFaces_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles comboBoxFaces.TextChanged
-        If listBoxFaces.SelectedIndex < 0 Then Return
-        listBoxFaces.Items(listBoxFaces.SelectedIndex) = comboBoxFaces.Text
+        KeepSelected(listBoxFaces, comboBoxFaces.Text)
     End Sub
 
     ''' <summary>The hair picker keeps listBoxHair's selected entry.</summary>
     Private Sub comboBoxHair_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles comboBoxHair.TextChanged
-        If listBoxHair.SelectedIndex < 0 Then Return
-        listBoxHair.Items(listBoxHair.SelectedIndex) = comboBoxHair.Text
+        KeepSelected(listBoxHair, comboBoxHair.Text)
     End Sub
 
     ''' <summary>

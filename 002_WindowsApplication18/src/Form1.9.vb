@@ -162,12 +162,10 @@ Partial Public Class Form1
         lists(1 - k).SelectedIndex = list.SelectedIndex
     End Sub
 
-    ''' <summary>Keeps the selected entry of both mirrored lists equal to the box's text.</summary>
-    Private Sub KeepName(ByVal box As TextBox, ByVal lists As ListBox(), ByVal boxes As TextBox())
-        Dim k As Integer = lists(Array.IndexOf(boxes, box)).SelectedIndex
-        If k < 0 Then Return
+    ''' <summary>Keeps the selected entry of both mirrored lists, which select the same entry, equal to the box's text.</summary>
+    Private Sub KeepName(ByVal box As TextBox, ByVal lists As ListBox())
         For Each list In lists
-            list.Items(k) = box.Text
+            KeepSelected(list, box.Text)
         Next
     End Sub
 
@@ -185,7 +183,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBoxBalls_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxBalls.TextChanged, textBoxBalls1.TextChanged
-        KeepName(sender, {listBoxBalls, listBoxBalls1}, {textBoxBalls, textBoxBalls1})
+        KeepName(sender, {listBoxBalls, listBoxBalls1})
     End Sub
 
     Private Sub ButtonSaveBalls_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonSaveBalls.Click, ButtonSaveBalls1.Click
@@ -213,7 +211,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub TextBoxBoots_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxBoots.TextChanged, textBoxBoots1.TextChanged
-        KeepName(sender, {listBoxBoot, listBoxBoot1}, {textBoxBoots, textBoxBoots1})
+        KeepName(sender, {listBoxBoot, listBoxBoot1})
     End Sub
 
     Private Sub ButtonSaveBoots_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonSaveBoots.Click, ButtonSaveBoots1.Click
