@@ -42,6 +42,7 @@ Public Class DatabaseTests
                        Assert.Equal(2000, data.Length)
                        Assert.Equal("Anton Weber", TextAt(data, &H12A + 220, 18))
                        Assert.Equal(185, CInt(data(&H130 + 220 + 40)))
+                       Assert.Equal(41, CInt(data(&H12A + 220 + 98)))
                        Assert.Equal(77, CInt(data(&H128 + 220 + 56)))
                        Assert.Equal(66, CInt(data(&H128 + 220 + 55)))
                        Assert.Equal({CByte(15), CByte(&H5A), CByte(&H5A), CByte(&H5A)}, data.Skip(470 + 220).Take(4).ToArray())
@@ -81,13 +82,15 @@ Public Class DatabaseTests
                        Part(Of TextBox)(editor, "textBoxBalls").Text = "Golden Ball"
                        Assert.Equal("Golden Ball", Part(Of ListBox)(editor, "listBoxBalls1").Items(1).ToString())
                        Assert.Equal("Ball B", Part(Of ListBox)(editor, "listBoxBallsdefault").Items(1).ToString())
+                       Part(Of ListBox)(editor, "listBoxBalls1").SelectedIndex = 2
+                       Part(Of TextBox)(editor, "textBoxBalls1").Text = "Silver Ball"
                        Using answers As New DialogAnswers()
                            Click(editor, "ButtonSaveBalls1964")
                            Assert.Single(answers.Captions)
                        End Using
                    End Using
                    Dim data = ReadPacked(packed)
-                   Assert.Equal({"Ball A", "Golden Ball", "Ball C"}, {0, 148, 296}.Select(Function(o) TextAt(data, o, 18)).ToArray())
+                   Assert.Equal({"Ball A", "Golden Ball", "Silver Ball"}, {0, 148, 296}.Select(Function(o) TextAt(data, o, 18)).ToArray())
                End Sub)
     End Sub
 

@@ -60,6 +60,7 @@ Public Module EditFiles
                                                  special.LongShooting = (n = 0)
                                                  Dim basics As New BasicSettings()
                                                  basics.Injury = 2
+                                                 basics.Nationality = 40 + n
                                              End Sub)
             data(854 + k * 220) = CByte(10 + k)
             BitConverter.GetBytes(CUShort(1000 + k)).CopyTo(data, 636 + k * 220)

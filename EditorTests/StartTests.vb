@@ -17,7 +17,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub OpeningAnEditFileListsItsContents()
+    Public Sub OpeningAnEditFileTwiceListsItsContentsOnce()
         Ui.Run(Sub()
                    Dim editFile = WriteEditFile(TempFolder())
                    Using editor = StartEditor()
@@ -29,8 +29,8 @@ Public Class StartTests
                        Assert.Equal({"Martin Keller", "Anton Berg", "<unnamed_", "Zoran Ilic", "Bruno Costa", "<unnamed_"},
                                     players.Items.Cast(Of Object)().Take(6).Select(Function(i) i.ToString()).ToArray())
                        Assert.Equal(4, Part(Of ListBox)(editor, "listboxPLayerDefault").Items.Count)
-                       Assert.Equal({"Anton Berg", "Bruno Costa", "Martin Keller", "Zoran Ilic"},
-                                    Part(Of ListBox)(editor, "listBoxSortetAlphaPlayer").Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToArray())
+                       Dim alphabetical = Part(Of ListBox)(editor, "listBoxSortetAlphaPlayer")
+                       Assert.Equal({"Anton Berg", "Bruno Costa", "Martin Keller", "Zoran Ilic"}, alphabetical.Items.Cast(Of String)())
                        Assert.Equal(7133, Part(Of ComboBox)(editor, "comboBoxPlayers").Items.Count)
                        Assert.Equal("26", Part(Of ListBox)(editor, "listBoxPlayerAge").Items(1).ToString())
                        Assert.Equal("1003", Part(Of ListBox)(editor, "listBoxPlayerID").Items(3).ToString())
@@ -48,6 +48,10 @@ Public Class StartTests
                        Assert.False(Part(Of GroupBox)(editor, "GroupBoxPCards").Enabled)
                        Assert.Equal("OF load succesfully...", Part(Of Label)(editor, "labelloadof").Text)
                        Assert.Equal(editFile, Part(Of TextBox)(editor, "textBoxPfad_PES2010_OF").Text)
+
+                       OpenEditFile(editor, editFile)
+                       Assert.Equal({"Anton Berg", "Bruno Costa", "Martin Keller", "Zoran Ilic"}, alphabetical.Items.Cast(Of String)())
+                       Assert.Equal(14265, Part(Of ListBox)(editor, "listBoxPlayerAge").Items.Count)
                    End Using
                End Sub)
     End Sub
@@ -94,6 +98,7 @@ Public Class StartTests
                        Assert.Equal("83", Part(Of TextBox)(editor, "textBoxSpeed").Text)
                        Assert.Equal("63", Part(Of TextBox)(editor, "textBoxAttack").Text)
                        Assert.Equal(1, Part(Of ComboBox)(editor, "comboBoxFoot").SelectedIndex)
+                       Assert.Equal(43, Part(Of ComboBox)(editor, "comboBoxNationality").SelectedIndex)
                        Assert.Equal(23, Part(Of ComboBox)(editor, "comboBoxGoalCeleb1").SelectedIndex)
                        Assert.Equal("28", Part(Of TextBox)(editor, "textBoxAge").Text)
                        Assert.Equal("1003", Part(Of TextBox)(editor, "textBoxPlayerID").Text)

@@ -53,13 +53,14 @@ Public Class TeamsTests
     End Sub
 
     <Fact>
-    Public Sub ARenamedLeagueIsSaved()
+    Public Sub ALeaguePickedInEitherListAndRenamedIsSavedInItsPlaceAfterASecondOpen()
         Ui.Run(Sub()
                    Dim editFile = WriteEditFile(TempFolder())
                    Using editor = StartEditor()
                        OpenEditFile(editor, editFile)
+                       OpenEditFile(editor, editFile)
                        ShowTab(editor, "TabPage3")
-                       Part(Of ListBox)(editor, "listBoxLeagues").SelectedIndex = 3
+                       Part(Of ListBox)(editor, "listboxLeague1").SelectedIndex = 3
                        Assert.Equal("League 3", Part(Of TextBox)(editor, "textBoxLeagues").Text)
                        Part(Of TextBox)(editor, "textBoxLeagues").Text = "Premier League"
                        Using New DialogAnswers()
@@ -71,6 +72,7 @@ Public Class TeamsTests
                        Assert.Equal("Premier League", ListText(editor, "listBoxLeagues", 3))
                        Assert.Equal("League 4", ListText(editor, "listBoxLeagues", 4))
                    End Using
+                   Assert.Equal("", TextAt(File.ReadAllBytes(editFile), 3235544 + 35 * 153, 18))
                End Sub)
     End Sub
 

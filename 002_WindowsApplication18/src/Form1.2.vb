@@ -196,12 +196,12 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>The face picker keeps listBoxFaces' selected entry.</summary>
-    Private Sub comboBoxFaces_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles comboBoxFaces.TextChanged
+    Private Sub comboBoxFaces_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles comboBoxFaces.TextChanged, comboBoxFaces.SelectedIndexChanged
         KeepSelected(listBoxFaces, comboBoxFaces.Text)
     End Sub
 
     ''' <summary>The hair picker keeps listBoxHair's selected entry.</summary>
-    Private Sub comboBoxHair_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles comboBoxHair.TextChanged
+    Private Sub comboBoxHair_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles comboBoxHair.TextChanged, comboBoxHair.SelectedIndexChanged
         KeepSelected(listBoxHair, comboBoxHair.Text)
     End Sub
 

@@ -72,9 +72,10 @@ Partial Public Class Form1
         Dim dataname As String
         dataname = ofdlg.FileName
         Me.TextBoxPfad_PES2010_OF.Text = dataname
-        ' _ListOfPlayers and the main lists are emptied so that loading a second file does not
-        ' append to the first one.
+        ' _ListOfPlayers, _ListOfLeagues, the main lists and (after BeginUpdate) every list loaded
+        ' below are emptied so that loading a second file does not append to the first one.
         _ListOfPlayers.RemoveRange(0, _ListOfPlayers.Count)
+        _ListOfLeagues.Clear()
         Me.comboBoxPlayers.Items.Clear()
         Me.listBoxPlayerList.Items.Clear()
         Me.listBoxFaces.Items.Clear()
@@ -88,14 +89,18 @@ Partial Public Class Form1
         ' BeginUpdate and EndUpdate, which makes loading thousands of entries take hours.
         Dim loadedLists As ListBox() = {listBoxPlayerList, listboxPLayerDefault, listBoxSortetAlphaPlayer, listBoxLeagues,
             listBoxTeams2, listBoxPlayerAge, listBoxPlayerID, listBoxFaces, listBoxHair, listBoxBoots, listBoxTeamsShort,
-            listBoxTeamID, ListBoxLoadChants, listBoxHomeStadium}
+            listBoxTeamID, ListBoxLoadChants, listBoxHomeStadium, listboxLeague1}
         Array.ForEach(loadedLists, Sub(list) list.BeginUpdate())
+        Array.ForEach(loadedLists, Sub(list) list.Items.Clear())
 
         playerArray = File.ReadAllBytes(ofdlg.FileName)
         Dim c As PESLib.Player.BasicSettings
 
 
 
+        ' Mono sorts a sorted list again on every Add, even between BeginUpdate and EndUpdate, so
+        ' the alphabetical list is filled unsorted and sorted once after the loop.
+        listBoxSortetAlphaPlayer.Sorted = False
         ' 14265 player records are read, indexes 0 to 14264. The age, ID, face, hair and boots
         ' loops below use the same count.
         For loop1 As Integer = 0 To 14264
@@ -150,6 +155,7 @@ Partial Public Class Form1
             lop.condition = p2.Condition()
 
             lop.injury = c.Injury
+            lop.nationality = c.Nationality
 
             lop.dribling = p5.Dribbling()
             lop.tacticdrible = p5.TacticalDribbling()
@@ -231,6 +237,7 @@ Partial Public Class Form1
 
             Math.Max(System.Threading.Interlocked.Increment(loop1), loop1 - 1)
         Next
+        listBoxSortetAlphaPlayer.Sorted = True
 
         'Leagues
 
@@ -249,6 +256,7 @@ Partial Public Class Form1
             _ListOfLeagues.Add(lop)
 
             Me.listBoxLeagues.Items.Add(p3.Name)
+            Me.listboxLeague1.Items.Add(p3.Name)
             Math.Max(System.Threading.Interlocked.Increment(x), x - 1)
         Next
 

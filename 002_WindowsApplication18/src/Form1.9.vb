@@ -155,11 +155,14 @@ Partial Public Class Form1
         File.WriteAllBytes(TempPath(unpacked), data)
     End Sub
 
-    ''' <summary>Shows the picked entry in its box and picks the same entry in the mirrored list.</summary>
+    ''' <summary>
+    ''' Picks the same entry in the mirrored list, then shows the picked entry in its box: the box's
+    ''' text is written into the selected entry of both lists, so both must be on it first.
+    ''' </summary>
     Private Sub ShowName(ByVal list As ListBox, ByVal lists As ListBox(), ByVal boxes As TextBox())
         Dim k As Integer = Array.IndexOf(lists, list)
-        boxes(k).Text = list.Text
         lists(1 - k).SelectedIndex = list.SelectedIndex
+        boxes(k).Text = list.Text
     End Sub
 
     ''' <summary>Keeps the selected entry of both mirrored lists, which select the same entry, equal to the box's text.</summary>
