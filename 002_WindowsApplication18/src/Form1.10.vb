@@ -168,10 +168,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
-        Dim dlg As New OpenFileDialog
-        dlg.Filter = "Bin-File (*.bin)|*.bin"
-        dlg.Title = "Datei Öffnen"
-        If dlg.ShowDialog() = DialogResult.OK Then FilePathTextBox.Text = dlg.FileName
+        ChooseFile("Bin-File (*.bin)|*.bin", "", FilePathTextBox)
     End Sub
 
 End Class

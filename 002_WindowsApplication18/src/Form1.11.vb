@@ -167,10 +167,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button9.Click
-        Dim dlg As New OpenFileDialog
-        dlg.Filter = "All Files (*.*)|*.*"
-        dlg.Title = "Datei Öffnen"
-        If dlg.ShowDialog() = DialogResult.OK Then SoundPathTextBox.Text = dlg.FileName
+        ChooseFile("All Files (*.*)|*.*", "", SoundPathTextBox)
     End Sub
 
 End Class

@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' <summary>Runs zlibtool.exe in Temp and waits for it: "NAME -d" unpacks, "NAME" packs.</summary>
     Private Sub RunZlibtool(ByVal arguments As String)
         Dim tool As New Process
-        tool.StartInfo.WorkingDirectory = Application.StartupPath & "/Temp/"
+        tool.StartInfo.WorkingDirectory = TempPath("")
         tool.StartInfo.FileName = "zlibtool.exe"
         tool.StartInfo.Arguments = arguments
         tool.Start()
@@ -19,15 +19,20 @@ Partial Public Class Form1
         tool.Close()
     End Sub
 
-    ''' <summary>Asks for a packed database file by its name; Nothing when the dialog is cancelled.</summary>
-    Private Function ChoosePacked(ByVal name As String, ByVal pathBox As TextBox) As String
+    ''' <summary>Asks for a file and shows its path in the box; Nothing when the dialog is cancelled.</summary>
+    Private Function ChooseFile(ByVal filter As String, ByVal name As String, ByVal pathBox As TextBox) As String
         Dim dlg As New OpenFileDialog
-        dlg.Filter = "Bin-File (" & name & ")|" & name
+        dlg.Filter = filter
         dlg.FileName = name
         dlg.Title = "Datei Öffnen"
         If dlg.ShowDialog() <> DialogResult.OK Then Return Nothing
         pathBox.Text = dlg.FileName
         Return dlg.FileName
+    End Function
+
+    ''' <summary>Asks for a packed database file by its name; Nothing when the dialog is cancelled.</summary>
+    Private Function ChoosePacked(ByVal name As String, ByVal pathBox As TextBox) As String
+        Return ChooseFile("Bin-File (" & name & ")|" & name, name, pathBox)
     End Function
 
     ''' <summary>Copies a packed file into Temp under its name and unpacks it there into NAME.unzlib.</summary>
