@@ -57,6 +57,22 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
+    Public Sub ANameTooLongForItsFieldIsCutAtTheLastWholeLetter()
+        Dim team = NewTeam()
+        team.ID1 = 5
+        team.teamData(99) = 9
+        team.TeamName = "Borussia Mönchengladbach Amateure"
+        Assert.Equal("Borussia Mönchengladbach Ama", team.TeamName)
+        Assert.Equal(9, CInt(team.teamData(99)))
+        team.TeamAbrev = "BMGAX"
+        Assert.Equal("BMG", team.TeamAbrev)
+        team.TeamAbrev = "ÖÄ"
+        Assert.Equal("Ö", team.TeamAbrev)
+        Assert.Equal(0, CInt(team.teamData(142)))
+        Assert.Equal(5, team.ID1)
+    End Sub
+
+    <Fact>
     Public Sub BinaereZahlWritesTheLowestBitFirst()
         Dim converter As New NumberBaseConverter()
         Assert.Equal("011", converter.binäreZahl("6"))

@@ -34,7 +34,8 @@ Public Class Team09
             For i = 70 To 98
                 teamData(i) = 0
             Next
-            ' Value must fit in 29 UTF-8 bytes.
+            ' Letters that would run past the 29 bytes of the field are left out.
+            value = FitField(value, 29)
             System.Text.Encoding.UTF8.GetBytes(value, 0, value.Length, teamData, 70)
         End Set
     End Property
@@ -53,9 +54,19 @@ Public Class Team09
             For i = 140 To 142
                 teamData(i) = 0
             Next
+            ' Letters that would run past the field are left out.
+            value = FitField(value, 3)
             System.Text.Encoding.UTF8.GetBytes(value, 0, value.Length, teamData, 140)
         End Set
     End Property
+
+    ''' <summary>The longest start of value whose UTF-8 form fits in size bytes.</summary>
+    Private Shared Function FitField(ByVal value As String, ByVal size As Integer) As String
+        Do While System.Text.Encoding.UTF8.GetByteCount(value) > size
+            value = value.Substring(0, value.Length - 1)
+        Loop
+        Return value
+    End Function
 
     Public Property Stadium() As Integer
         Get
