@@ -7,7 +7,7 @@ Public Class DatabaseTests
     Public Sub APlayerSavedIntoTheOnlineDBIsPackedIntoUnnamed4AndUnnamed1967()
         Ui.Run(Sub()
                    Dim folder = TempFolder()
-                   Dim database(1999) As Byte
+                   Dim database(1599999) As Byte
                    For i = 691 To 693
                        database(i) = &H5A
                    Next
@@ -20,6 +20,9 @@ Public Class DatabaseTests
                        End Using
                        Assert.Equal(unnamed4, Part(Of TextBox)(editor, "textBoxPfadunnamed_4").Text)
 
+                       ' Every player is saved, not only those up to the selected one.
+                       Part(Of ListBox)(editor, "listBoxPlayerList").SelectedIndex = 3
+                       Part(Of TextBox)(editor, "textBoxPlayerName").Text = "Zoran Novak"
                        Part(Of ListBox)(editor, "listBoxPlayerList").SelectedIndex = 1
                        Part(Of TextBox)(editor, "textBoxPlayerName").Text = "Anton Weber"
                        Part(Of TextBox)(editor, "textBoxHeight").Text = "185"
@@ -39,8 +42,9 @@ Public Class DatabaseTests
                    End Using
                    For Each packed In {unnamed4, unnamed1967}
                        Dim data = ReadPacked(packed)
-                       Assert.Equal(2000, data.Length)
+                       Assert.Equal(1600000, data.Length)
                        Assert.Equal("Anton Weber", TextAt(data, &H12A + 220, 18))
+                       Assert.Equal("Zoran Novak", TextAt(data, &H12A + 3 * 220, 18))
                        Assert.Equal(185, CInt(data(&H130 + 220 + 40)))
                        Assert.Equal(41, CInt(data(&H12A + 220 + 98)))
                        Assert.Equal(77, CInt(data(&H128 + 220 + 56)))

@@ -53,12 +53,15 @@ Public Class PlayerEditorTests
                        Part(Of TextBox)(editor, "textBoxHeight").Text = "190"
                        Part(Of TextBox)(editor, "textBoxHeading").Text = "88"
                        Part(Of TextBox)(editor, "textBoxSpeed").Text = "91"
-                       Part(Of TextBox)(editor, "textBoxAge").Text = "31"
                        Part(Of ComboBox)(editor, "comboBoxFavSide").SelectedIndex = 2
                        Part(Of ComboBox)(editor, "comboBoxDribbleStyle").SelectedIndex = 9
                        Part(Of CheckBox)(editor, "checkBoxPosGK").Checked = True
                        Part(Of CheckBox)(editor, "checkBoxLines").Checked = True
                        Part(Of CheckBox)(editor, "checkBoxMidleShooting").Checked = True
+                       ' An age that is no byte stops the save and leaves the file free for the next one.
+                       Part(Of TextBox)(editor, "textBoxAge").Text = "old"
+                       Assert.Throws(Of InvalidCastException)(Sub() Click(editor, "ButtonSavePlayerOF"))
+                       Part(Of TextBox)(editor, "textBoxAge").Text = "31"
                        Using New DialogAnswers()
                            Click(editor, "ButtonSavePlayerOF")
                        End Using
@@ -104,6 +107,19 @@ Public Class PlayerEditorTests
                            attack.Text = band.Item1
                            Assert.Equal(band.Item2, attack.BackColor)
                        Next
+
+                       ' Each edit updates the selected entry in place; with none selected it stores nothing.
+                       Dim players = Part(Of List(Of ListOfPlayers))(editor, "_ListOfPlayers")
+                       Dim count = players.Count
+                       Part(Of TextBox)(editor, "textBoxSpeed").Text = "88"
+                       Assert.Equal("88", players(0).topspeed)
+                       Assert.Equal(count, players.Count)
+                       Part(Of ListBox)(editor, "listBoxPlayerList").SelectedIndex = -1
+                       Part(Of TextBox)(editor, "textBoxSpeed").Text = "70"
+                       attack.Text = "70"
+                       Part(Of TextBox)(editor, "textBoxPlayerName").Text = "Nobody"
+                       Assert.Equal("88", players(0).topspeed)
+                       Assert.Equal(count, players.Count)
                    End Using
                End Sub)
     End Sub

@@ -17,11 +17,11 @@ Public Class RelinkTests
 
     ''' <summary>
     ''' The strings of player 1 ("Anton Berg", shirt "ANTON BERG") where the relink blocks write
-    ''' them for team 1 and the language's name base, and the stadium byte of the packed file.
+    ''' them for team 1 and the language's name base, and the stadium byte, all in the unpacked data.
     ''' </summary>
     Private Shared Sub AssertRelinked(ByVal packed As String, ByVal nameBase As Integer)
-        Assert.Equal(7, CInt(File.ReadAllBytes(packed)(1214 + 1140)))
         Dim data = ReadPacked(packed)
+        Assert.Equal(7, CInt(data(1214 + 1140)))
         Assert.Equal("Anton Berg", TextAt(data, 401132 + 148, 18))
         Assert.Equal("ANTON BE", TextAt(data, 401202 + 148, 8))
         Assert.Equal("Anton Berg", TextAt(data, nameBase + 1140, 18))
@@ -43,6 +43,19 @@ Public Class RelinkTests
                        Assert.Equal("7", Part(Of TextBox)(editor, "TextBoxHomeStadium").Text)
                        Assert.Empty(Directory.GetFiles(Path.Combine(Application.StartupPath, "Temp"), "unnamed*"))
 
+                       ' With no team selected, or no stadium number, the chosen file stays as it was.
+                       Part(Of ListBox)(editor, "listBoxTeamList").SelectedIndex = -1
+                       Using New DialogAnswers(packed)
+                           Click(editor, "ButtonSaveTeamDB")
+                       End Using
+                       Part(Of ListBox)(editor, "listBoxTeamList").SelectedIndex = 1
+                       Part(Of TextBox)(editor, "TextBoxHomeStadium").Text = ""
+                       Using New DialogAnswers(packed)
+                           Assert.Throws(Of InvalidCastException)(Sub() Click(editor, "ButtonSaveTeamDB"))
+                       End Using
+                       Assert.Equal(before, File.ReadAllBytes(packed))
+
+                       Part(Of TextBox)(editor, "TextBoxHomeStadium").Text = "7"
                        Using answers As New DialogAnswers(packed)
                            Click(editor, "ButtonSaveTeamDB")
                            Assert.Equal({"Done...: Team´s relinked !!"}, answers.Captions)

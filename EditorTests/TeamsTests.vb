@@ -13,6 +13,9 @@ Public Class TeamsTests
         Ui.Run(Sub()
                    Dim editFile = WriteEditFile(TempFolder())
                    Using editor = StartEditor()
+                       ' With no edit file open a language box does not stay checked, so opening loads its teams.
+                       Part(Of CheckBox)(editor, "checkBoxSelectEnglish").Checked = True
+                       Assert.False(Part(Of CheckBox)(editor, "checkBoxSelectEnglish").Checked)
                        Part(Of CheckBox)(editor, "CheckBoxEng").Checked = True
                        OpenEditFile(editor, editFile)
                        ShowTab(editor, "TabPage2")
@@ -156,10 +159,8 @@ Public Class TeamsTests
                    Dim radar = Path.Combine(TempFolder(), "radar.bin")
                    File.WriteAllBytes(radar, New Byte(1861514 + 5 * 388 + 1) {})
                    Using editor = StartEditor()
-                       Part(Of CheckBox)(editor, "CheckBoxEng").Checked = True
                        OpenEditFile(editor, WriteEditFile(TempFolder()))
                        ShowTab(editor, "TabPage2")
-                       Part(Of ListBox)(editor, "listBoxTeamList").SelectedIndex = 3
                        Click(editor, "ButtonChangeColor")
                        Dim colours = Application.OpenForms.OfType(Of FormColor)().Single()
                        Dim typed = {100, 200, 50, 255, 0, 137}
@@ -170,6 +171,11 @@ Public Class TeamsTests
                            Click(editor, "Button5")
                        End Using
                        Assert.Equal(radar, Part(Of TextBox)(editor, "FilePathTextBox").Text)
+                       ' No language is loaded yet, so no team is selected and nothing is written.
+                       Click(editor, "ButtonSaveRadarDB")
+                       Assert.True(File.ReadAllBytes(radar).All(Function(b) b = 0))
+                       Part(Of CheckBox)(editor, "checkBoxSelectEnglish").Checked = True
+                       Part(Of ListBox)(editor, "listBoxTeamList").SelectedIndex = 3
                        Click(editor, "ButtonSaveRadarDB")
                        Assert.Equal("", Part(Of TextBox)(colours, "TextBox13").Text)
 

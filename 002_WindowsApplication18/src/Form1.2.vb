@@ -78,6 +78,7 @@ Partial Public Class Form1
     Private Sub PlayerText_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxPlayerName.TextChanged,
             textBoxPlayerShirtName.TextChanged, textBoxPlayerSpacing.TextChanged, textBoxHeight.TextChanged,
             textBoxWeight.TextChanged, textBoxCommentary.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         CallByName(_ListOfPlayers(listBoxPlayerList.SelectedIndex), PlayerFields()(sender), CallType.Let, DirectCast(sender, TextBox).Text)
     End Sub
 
@@ -88,6 +89,7 @@ Partial Public Class Form1
             comboBoxDKStyle.SelectedIndexChanged, comboBoxDribbleStyle.SelectedIndexChanged, comboBoxFKStyle.SelectedIndexChanged,
             comboBoxPKStyle.SelectedIndexChanged, comboBoxGoalCeleb1.SelectedIndexChanged, comboBoxGoalCeleb2.SelectedIndexChanged,
             comboBoxNationality.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         CallByName(_ListOfPlayers(listBoxPlayerList.SelectedIndex), PlayerFields()(sender), CallType.Let, DirectCast(sender, ComboBox).SelectedIndex.ToString())
     End Sub
 
@@ -115,6 +117,7 @@ Partial Public Class Form1
             checkBoxenforcer.CheckedChanged, checkBoxlongRanger.CheckedChanged, checkBoxincisiveRun.CheckedChanged,
             checkBoxcutBackPass.CheckedChanged, checkBoxBoxtoBox.CheckedChanged, checkBoxearlyCross.CheckedChanged,
             checkBoxpinpointPass.CheckedChanged, checkboxmazingRun.CheckedChanged, checkBoxspeedMerchant.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         CallByName(_ListOfPlayers(listBoxPlayerList.SelectedIndex), PlayerFields()(sender), CallType.Let, DirectCast(sender, CheckBox).Checked.ToString())
     End Sub
 
@@ -126,10 +129,11 @@ Partial Public Class Form1
             textBoxDefence.TextChanged, textBoxBalance.TextChanged, textBoxStamina.TextChanged, textBoxTeamWork.TextChanged,
             textBoxGKSkill.TextChanged, textBoxMentality.TextChanged, textBoxAgression.TextChanged, textBoxTechnique.TextChanged,
             textBoxJump.TextChanged, textBoxHeading.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         Dim lol As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         Dim tB As TextBox = DirectCast(sender, TextBox)
         CallByName(lol, PlayerFields()(tB), CallType.Let, tB.Text)
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
 
         tB.BackColor = Color.White
         Dim rating As Integer
@@ -211,6 +215,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button8_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button8.Click
         Dim k As Integer = listBoxPlayerList.SelectedIndex
+        If k < 0 Then Return
         Dim bin As Byte() = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         If checkBoxFaces.Checked Then
             Buffer.BlockCopy(BitConverter.GetBytes(CUShort(listBoxFaces.Text - 258)), 0, bin, 800 + k * 220, 2)

@@ -12,14 +12,14 @@ Partial Public Class Form1
         Dim lol As ListOfPlayers
 
 
-        ' A player must be selected. With nothing selected SelectedIndex is -1, and the List
-        ' indexer throws ArgumentOutOfRangeException.
+        ' With no player selected (SelectedIndex -1) there is no entry to store the text on.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         ' This stores the raw text from before the checks below. A clamped or cleared value
         ' reaches the player only because changing Text raises this event again, and that nested
         ' pass stores the new text.
         lol.topspeed = textBoxSpeed.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
 
         ' The checks work on sender rather than on a named box, so this block is the same in every
         ' handler.
@@ -84,10 +84,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxAcc.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.acceleration = textBoxAcc.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             ' The reset to White, the parse test, the 1–99 clamp and the colour bands work exactly
@@ -135,10 +135,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxResponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxResponse.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.response = textBoxResponse.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -183,10 +183,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxAgility_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxAgility.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.agility = textBoxAgility.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             ' As in the speed handler, a value from 1 to 74 keeps the White set here, and a
@@ -233,10 +233,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxDribleAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxDribleAcc.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.dribleacc = textBoxDribleAcc.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -281,10 +281,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxDribleSpd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxDribleSpd.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.driblespeed = textBoxDribleSpd.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -329,10 +329,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxShortPassAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShortPassAcc.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.shortpassacc = textBoxShortPassAcc.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             ' As in the speed handler, "abc" clears the box, "0" becomes "1" and "120" becomes
@@ -379,10 +379,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxShortPassSpd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShortPassSpd.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.shortpassspd = textBoxShortPassSpd.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -427,10 +427,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxLongPassAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxLongPassAcc.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.longpassacc = textBoxLongPassAcc.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -475,10 +475,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxLongPassSpd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxLongPassSpd.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.longpassspeed = textBoxLongPassSpd.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -523,10 +523,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxShotAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShotAcc.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.shotacc = textBoxShotAcc.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -571,10 +571,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxShotPwr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShotPwr.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.shotpower = textBoxShotPwr.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -619,10 +619,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxShotTech_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShotTech.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.shottech = textBoxShotTech.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -667,10 +667,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxFKAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxFKAcc.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.fkacc = textBoxFKAcc.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             ' As in the speed handler, a number beyond the Int32 range is cleared by the Catch,
@@ -717,10 +717,10 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub textBoxSwerveCurving_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxSwerveCurving.TextChanged
         Dim lol As ListOfPlayers
-        ' Throws if no player is selected, because SelectedIndex is then -1.
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
         lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         lol.swerve = textBoxSwerveCurving.Text
-        _ListOfPlayers.Add(lol)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White

@@ -12,10 +12,11 @@ Partial Public Class Form1
     ''' <summary>
     ''' Processes the selected team's records in unnamed_11.bin for each checked language. The steps
     ''' run in a fixed order: copy the file to Temp, decompress it with zlibtool, run the
-    ''' per-language blocks on the .unzlib file, recompress it, replace the user's file, then write
-    ''' the home stadium byte.
+    ''' per-language blocks on the .unzlib file, write the home stadium byte into it, recompress
+    ''' it, then replace the user's file. With no team selected nothing is done.
     ''' </summary>
     Private Sub ButtonSaveTeamDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveTeamDB.Click, ButtonSaveBanner_11.Click
+        If listBoxTeamList.SelectedIndex < 0 Then Return
 
 
         'Open File | Browse Dialog only show bin files
@@ -89,8 +90,7 @@ Partial Public Class Form1
                 ' last byte stays zero.
                 Dim _byteCopyArray(0 To 148) As Byte
                 ' The start and end bounds are the same, so the body runs once, for the selected
-                ' team only. With no selection, SelectedIndex is -1, and that -1 goes into both
-                ' the list lookup and the offset below.
+                ' team only.
                 For i = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
                     ' One index addresses both _ListOfPlayers and the record offset in the file.
                     ' The list order must therefore match the record order in the table.
@@ -1053,6 +1053,28 @@ Partial Public Class Form1
             '===================================
             '===================================
 
+            Dim bw0 As BinaryWriter
+
+            Dim z0 As Integer
+            Dim b0 As Byte
+            ' CByte accepts whole numbers from 0 to 255. Empty or non-numeric text throws
+            ' InvalidCastException and larger values throw OverflowException, both before the
+            ' file is opened and before the chosen file is replaced.
+            b0 = CByte(TextBoxHomeStadium.Text)
+            ' This opens the unpacked file, before it is packed again. FileMode.Open requires it
+            ' to exist and keeps its length, so the write below replaces exactly one byte.
+            bw0 = New BinaryWriter(File.Open(Application.StartupPath & "/Temp/unnamed_11.bin.unzlib", FileMode.Open))
+
+            For z0 = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
+                ' The home stadium byte sits at 1214 + index * 1140 from the start of the unpacked
+                ' data. For team 5 that is 1214 + 5700 = 6914. 1214 is 18 bytes past the 1196
+                ' window used in the blocks above.
+                bw0.BaseStream.Position = CInt(1214 + (z0 * 1140))
+                bw0.Write(b0)
+            Next
+            ' Close flushes the written byte and releases the file handle.
+            bw0.Close()
+
             'now start to zlib the unzlib file into bin file
             Dim proc24 As New Process
             ' wenn der dos befehl in einem bestimmten Verzeichniss ausgeführt
@@ -1098,28 +1120,6 @@ Partial Public Class Form1
             '===============================================================
             '===============================================================
 
-
-            Dim bw0 As BinaryWriter
-            ' This opens the file that was just moved back into place. FileMode.Open requires it
-            ' to exist and keeps its length, so the write below replaces exactly one byte.
-            bw0 = New BinaryWriter(File.Open(TextBoxTeamPath.Text, FileMode.Open))
-
-            Dim z0 As Integer
-            Dim b0 As Byte
-
-            For z0 = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
-                ' The home stadium byte sits at 1214 + index * 1140 from the start of the file.
-                ' For team 5 that is 1214 + 5700 = 6914. 1214 is 18 bytes past the 1196 window
-                ' used in the blocks above.
-                bw0.BaseStream.Position = CInt(1214 + (z0 * 1140))
-                ' CByte accepts whole numbers from 0 to 255. Empty or non-numeric text throws
-                ' InvalidCastException and larger values throw OverflowException, both before any
-                ' byte is written.
-                b0 = CByte(TextBoxHomeStadium.Text)
-                bw0.Write(b0)
-            Next
-            ' Close flushes the written byte and releases the file handle.
-            bw0.Close()
             ' the clear code
             TextBoxHomeStadium.Text = ""
 

@@ -10,6 +10,8 @@ Partial Public Class Form1
     ''' by a trailing "1", which gives 16 characters when every field is exactly five digits long.
     ''' </summary>
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click, ButtonSaveRadarDB.Click
+        ' With no team selected there is no record to write the codes into.
+        If listBoxTeamList.SelectedIndex < 0 Then Return
         ' FileMode.Open needs the file to exist and throws if it does not. The file is opened
         ' before any of the conversions below run.
         Dim binr As New BinaryWriter(File.Open(FilePathTextBox.Text, FileMode.Open))
@@ -121,8 +123,7 @@ Partial Public Class Form1
         color.TextBox20.Text = color.TextBox20.Text & "1"
 
         color.TextBox17.Text = sharp.dezimalZahl(color.TextBox20.Text)
-        ' This loop makes a single pass for the selected team. If no team is selected,
-        ' SelectedIndex is -1 and the pass still runs with i = -1.
+        ' This loop makes a single pass for the selected team.
         For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex Step +1
             ' Team records are 388 bytes apart. For example, team 2 starts this code at 1861322 +
             ' 776 = 1862098.
@@ -181,9 +182,9 @@ Partial Public Class Form1
         Dim Name As ListOfPlayers
 
         ' Together with the offset += 1 at the end of the body, this loop visits offsets 0, 2, 4
-        ' and so on up to the selected index. _ListOfPlayers needs at least SelectedIndex + 1
-        ' entries or the indexer throws.
-        For offset As Integer = 0 To listBoxPlayerList.SelectedIndex Step +1
+        ' and so on up to the last player of listBoxPlayerList, whose entries come first in
+        ' _ListOfPlayers.
+        For offset As Integer = 0 To listBoxPlayerList.Items.Count - 1 Step +1
             Name = _ListOfPlayers(offset)
             ' Records are 220 bytes apart starting at &H12A. For example, offset 2 starts at 298 +
             ' 440 = 738. A record that runs past the end of fullDb makes BlockCopy throw.
@@ -206,7 +207,7 @@ Partial Public Class Form1
 
         Dim Nationality As ListOfPlayers
 
-        For offset As Integer = 0 To listBoxPlayerList.SelectedIndex Step +1
+        For offset As Integer = 0 To listBoxPlayerList.Items.Count - 1 Step +1
 
             Nationality = _ListOfPlayers(offset)
             ' This pass uses base &H130, six bytes after the name pass, with the same 220-byte
@@ -227,7 +228,7 @@ Partial Public Class Form1
 
         Dim NationalityTeam As ListOfPlayers
 
-        For offset As Integer = 0 To listBoxPlayerList.SelectedIndex Step +1
+        For offset As Integer = 0 To listBoxPlayerList.Items.Count - 1 Step +1
 
             NationalityTeam = _ListOfPlayers(offset)
             ' This pass uses base &H132, with the same 220-byte stride and the same even offsets.
@@ -247,7 +248,7 @@ Partial Public Class Form1
 
         Dim Teams As ListOfPlayers
 
-        For offset As Integer = 0 To listBoxPlayerList.SelectedIndex Step +1
+        For offset As Integer = 0 To listBoxPlayerList.Items.Count - 1 Step +1
 
             Teams = _ListOfPlayers(offset)
             ' This pass uses base &H128, two bytes before the name pass.
@@ -341,8 +342,8 @@ Partial Public Class Form1
         ' The first write saves the even-offset passes before the odd-offset passes reuse fullDb.
         File.WriteAllBytes(Application.StartupPath & "\Temp\tempd.bin", fullDb)
         ' Starting at 1 with the same step of two, these passes visit the odd offsets 1, 3, 5 and
-        ' so on that the passes above skipped. If the selected index is 0, none of them run.
-        For offset As Integer = 1 To listBoxPlayerList.SelectedIndex Step +1
+        ' so on that the passes above skipped. With a single player, none of them run.
+        For offset As Integer = 1 To listBoxPlayerList.Items.Count - 1 Step +1
             Name = _ListOfPlayers(offset)
             System.Buffer.BlockCopy(fullDb, Int(&H12A) + (offset * 220), myPlayerData, 0, 220)
 
@@ -359,7 +360,7 @@ Partial Public Class Form1
             System.Buffer.BlockCopy(myPlayerData, 0, fullDb, &H12A + (offset * 220), 220)
             offset += 1
         Next
-        For offset As Integer = 1 To listBoxPlayerList.SelectedIndex Step +1
+        For offset As Integer = 1 To listBoxPlayerList.Items.Count - 1 Step +1
 
             Nationality = _ListOfPlayers(offset)
             System.Buffer.BlockCopy(fullDb, &H130 + (offset * 220), myPlayerData, 0, 220)
@@ -375,7 +376,7 @@ Partial Public Class Form1
             offset += 1
         Next
 
-        For offset As Integer = 1 To listBoxPlayerList.SelectedIndex Step +1
+        For offset As Integer = 1 To listBoxPlayerList.Items.Count - 1 Step +1
 
             Teams = _ListOfPlayers(offset)
             System.Buffer.BlockCopy(fullDb, &H128 + (offset * 220), myPlayerData, 0, 220)
@@ -469,6 +470,11 @@ Partial Public Class Form1
         ' This write must come before the BinaryWriter below opens the file. Otherwise it would
         ' overwrite the age written there.
         File.WriteAllBytes(Application.StartupPath & "\Temp\tempd.bin", fullDb)
+        ' With no player selected there is no age to write.
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
+        ' CType to Byte throws if the text is not numeric or is outside 0 to 255, before the file
+        ' is opened.
+        Dim age = CType(textBoxAge.Text, Byte)
 
         Dim bw As New BinaryWriter(File.Open(Application.StartupPath & "\Temp\tempd.bin", FileMode.Open))
 
@@ -477,9 +483,6 @@ Partial Public Class Form1
             ' Ages are 220 bytes apart starting at 470. For example, player 3 is at 470 + 660 =
             ' 1130.
             bw.BaseStream.Position = 470 + (i * 220)
-
-            ' CType to Byte throws if the text is not numeric or is outside 0 to 255.
-            Dim age = CType(textBoxAge.Text, Byte)
             ' One byte, as the OF save writes it: an age of 25 writes 10, and 14 writes 255.
             bw.Write(CByte((age - 15) And &HFF))
 

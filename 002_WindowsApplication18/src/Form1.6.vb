@@ -8,6 +8,8 @@ Partial Public Class Form1
     ''' are.
     ''' </summary>
     Private Sub checkBoxSelectEnglish_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxSelectEnglish.CheckedChanged
+        ' With no edit file to read, the box does not stay checked and the lists stay as they are.
+        If checkBoxSelectEnglish.Checked AndAlso Not IO.File.Exists(textBoxPfad_PES2010_OF.Text) Then checkBoxSelectEnglish.Checked = False
         If checkBoxSelectEnglish.Checked = True Then
             checkBoxSelectFrance.Checked = False
             checkBoxSelectGerman.Checked = False
@@ -21,8 +23,7 @@ Partial Public Class Form1
             listBoxTeams2.Items.Clear()
 
             ' The whole file is read from disk on every load, so changes saved since the last load
-            ' show up. A missing or unreadable path throws here, and nothing in this handler
-            ' catches it.
+            ' show up.
             playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
 
             Dim i As Integer
@@ -69,6 +70,7 @@ Partial Public Class Form1
     ''' 3163122.
     ''' </summary>
     Private Sub checkBoxSelectGerman_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxSelectGerman.CheckedChanged
+        If checkBoxSelectGerman.Checked AndAlso Not IO.File.Exists(textBoxPfad_PES2010_OF.Text) Then checkBoxSelectGerman.Checked = False
         If checkBoxSelectGerman.Checked = True Then
             checkBoxSelectFrance.Checked = False
             checkBoxSelectEnglish.Checked = False
@@ -108,6 +110,7 @@ Partial Public Class Form1
     ''' after the English base. The last read starts at 3162482 and ends at 3163052.
     ''' </summary>
     Private Sub checkBoxSelectFrance_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxSelectFrance.CheckedChanged
+        If checkBoxSelectFrance.Checked AndAlso Not IO.File.Exists(textBoxPfad_PES2010_OF.Text) Then checkBoxSelectFrance.Checked = False
         If checkBoxSelectFrance.Checked = True Then
             checkBoxSelectEnglish.Checked = False
             checkBoxSelectGerman.Checked = False
@@ -147,6 +150,7 @@ Partial Public Class Form1
     ''' 3162622 and ends at 3163192.
     ''' </summary>
     Private Sub checkBoxSelectItaly_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxSelectItaly.CheckedChanged
+        If checkBoxSelectItaly.Checked AndAlso Not IO.File.Exists(textBoxPfad_PES2010_OF.Text) Then checkBoxSelectItaly.Checked = False
         If checkBoxSelectItaly.Checked = True Then
 
             checkBoxSelectEnglish.Checked = False
@@ -187,6 +191,7 @@ Partial Public Class Form1
     ''' 3162692 and ends at 3163262.
     ''' </summary>
     Private Sub checkBoxSelectSpain_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxSelectSpain.CheckedChanged
+        If checkBoxSelectSpain.Checked AndAlso Not IO.File.Exists(textBoxPfad_PES2010_OF.Text) Then checkBoxSelectSpain.Checked = False
         If checkBoxSelectSpain.Checked = True Then
 
             checkBoxSelectEnglish.Checked = False
@@ -228,6 +233,7 @@ Partial Public Class Form1
     ''' long for this league to load.
     ''' </summary>
     Private Sub checkBoxSelectPortugal_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles checkBoxSelectPortugal.CheckedChanged
+        If checkBoxSelectPortugal.Checked AndAlso Not IO.File.Exists(textBoxPfad_PES2010_OF.Text) Then checkBoxSelectPortugal.Checked = False
         If checkBoxSelectPortugal.Checked = True Then
             checkBoxSelectEnglish.Checked = False
             checkBoxSelectFrance.Checked = False
@@ -494,6 +500,7 @@ Partial Public Class Form1
     ''' from 2774882.
     ''' </summary>
     Private Sub ButtonRefreshTeams_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonRefreshTeams.Click, loadTeamsButton.Click
+        If Not IO.File.Exists(textBoxPfad_PES2010_OF.Text) Then Return
         listBoxTeamList.Items.Clear()
         listBoxTeams2.Items.Clear()
 

@@ -783,6 +783,9 @@ Partial Public Class Form1
         ' whole file from bin, which still holds the old age byte, so patching the age any earlier
         ' would be overwritten. The stream also has to be closed before the next WriteAllBytes on
         ' this path.
+        ' CByte throws if the text is not a whole number from 0 to 255, before the file is
+        ' opened.
+        Dim newage As Byte = CByte(Me.textBoxAge.Text)
         Dim bw As BinaryWriter = New BinaryWriter(File.Open(Me.TextBoxPfad_PES2010_OF.Text, FileMode.Open))
 
         ' This loop runs exactly once, for the selected player only.
@@ -790,10 +793,8 @@ Partial Public Class Form1
 
 
             bw.BaseStream.Position = CInt(854 + loop3 * 220)
-            ' CByte throws if the text is not a whole number from 0 to 255. Subtracting 15 gives
-            ' an Integer, and And &HFF folds it back into one byte. For example, 25 is stored as
-            ' 10, and 14 is stored as 255.
-            Dim newage As Byte = CByte(Me.textBoxAge.Text)
+            ' Subtracting 15 gives an Integer, and And &HFF folds it back into one byte. For
+            ' example, 25 is stored as 10, and 14 is stored as 255.
             bw.Write(CByte((newage - 15) And &HFF))
 
 

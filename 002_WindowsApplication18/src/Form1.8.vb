@@ -5,11 +5,13 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Works on a copy in the Temp folder under the fixed name unnamed_1973.bin. The copy is
-    ''' unpacked with zlibtool.exe, edited once per checked language and repacked. The result then
-    ''' replaces the chosen file, and a stadium byte is written into it. Every step waits for the
-    ''' previous one, because each step reads the file the previous one left behind.
+    ''' unpacked with zlibtool.exe, edited once per checked language, given the stadium byte and
+    ''' repacked. The result then replaces the chosen file. Every step waits for the previous one,
+    ''' because each step reads the file the previous one left behind. With no team selected
+    ''' nothing is done.
     ''' </summary>
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1973.Click, ButtonSaveBanner_1973.Click, ButtonSaveChants1973.Click, ButtonSaveChants19731.Click
+        If listBoxTeamList.SelectedIndex < 0 Then Return
         Dim Brushwriter As System.IO.BinaryWriter
         Dim dlg As New OpenFileDialog 'OpenFileDialog-Objekt erstellen
 
@@ -91,8 +93,7 @@ Partial Public Class Form1
 
                 ' The loop runs once, for the selected team only. i serves both as the index into
                 ' _ListOfPlayers and as the record number in the file, so the list order must
-                ' match the record order. With nothing selected, SelectedIndex is -1 and that
-                ' value is used as an index and in the offsets.
+                ' match the record order.
                 For i = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
                     NewPlayer = _ListOfPlayers(i)
 
@@ -777,6 +778,30 @@ Partial Public Class Form1
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
             End If
 
+            Dim NewWrite As Byte
+            Dim nun As Integer
+            ' CByte accepts 0 to 255 and rounds fractions to the nearest even number. An empty
+            ' or non-numeric text throws InvalidCastException and a value out of range throws
+            ' OverflowException, and either happens before the file is opened or replaced.
+            NewWrite = CByte(TextBoxHomeStadium.Text)
+
+            ' FileMode.Open requires the file to exist and writes over bytes in place without
+            ' changing the file length. The file is the unpacked copy, before it is packed again.
+            Brushwriter = New System.IO.BinaryWriter(File.Open(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", FileMode.Open))
+
+            ' Runs once, for the selected team.
+            For nun = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
+
+                ' For nun = 2 the position is 1214 + 2 * 1140 = 3494. A position past the end of
+                ' the file extends the file when the byte is written.
+                Brushwriter.BaseStream.Position = 1214 + (nun * 1140)
+
+                Brushwriter.Write((NewWrite))
+
+            Next nun
+
+            Brushwriter.Close()
+
             Dim compress As New System.Diagnostics.Process
             compress.StartInfo.WorkingDirectory = Application.StartupPath + "/Temp/"
             compress.StartInfo.FileName = "zlibtool.exe"
@@ -803,31 +828,6 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(ChantsPathTextBox.Text.ToString())
 
             My.Computer.FileSystem.MoveFile(Application.StartupPath + "/Temp/unnamed_1973.bin", ChantsPathTextBox.Text.ToString())
-
-            ' FileMode.Open requires the file to exist and writes over bytes in place without
-            ' changing the file length. At this point the file is the repacked one just moved
-            ' back, not the unpacked copy.
-            Brushwriter = New System.IO.BinaryWriter(File.Open(ChantsPathTextBox.Text, FileMode.Open))
-
-            Dim NewWrite As Byte
-            Dim nun As Integer
-            ' Runs once, for the selected team. As above, nothing selected gives -1.
-            For nun = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
-
-                ' For nun = 2 the position is 1214 + 2 * 1140 = 3494. A position past the end of
-                ' the file extends the file when the byte is written.
-                Brushwriter.BaseStream.Position = 1214 + (nun * 1140)
-
-                ' CByte accepts 0 to 255 and rounds fractions to the nearest even number. An empty
-                ' or non-numeric text throws InvalidCastException and a value out of range throws
-                ' OverflowException, and either happens after the file has already been replaced.
-                NewWrite = CByte(TextBoxHomeStadium.Text)
-
-                Brushwriter.Write((NewWrite))
-
-            Next nun
-
-            Brushwriter.Close()
 
             ' Cleared so that the next run needs a fresh stadium number.
             TextBoxHomeStadium.Text = ""

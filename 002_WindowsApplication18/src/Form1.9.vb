@@ -68,12 +68,13 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The steps of Button10_Click on unnamed_1975.bin, the file named in KitsPathTextBox: each
-    ''' checked language writes the selected team's strings into the unpacked file, which is packed
-    ''' back over the chosen file before the home stadium byte goes in.
+    ''' checked language writes the selected team's strings into the unpacked file, and the home
+    ''' stadium byte goes in before it is packed back over the chosen file.
     ''' </summary>
     Private Sub RelinkKits()
-        Dim data As Byte() = Unpack(KitsPathTextBox.Text, "unnamed_1975.bin")
         Dim i As Integer = listBoxTeamList.SelectedIndex
+        If i < 0 Then Return
+        Dim data As Byte() = Unpack(KitsPathTextBox.Text, "unnamed_1975.bin")
         Dim team As ListOfPlayers = _ListOfPlayers(i)
         Dim languages As CheckBox() = {checkBoxSelectEnglish, checkBoxSelectFrance, checkBoxSelectGerman,
             checkBoxSelectItaly, checkBoxSelectSpain, checkBoxSelectPortugal}
@@ -87,14 +88,11 @@ Partial Public Class Form1
                 SetRecordName(data, 1196 + i * 1140, 1140, team.shirtname, 8)
             End If
         Next
+        data(1214 + i * 1140) = CByte(TextBoxHomeStadium.Text)
         File.WriteAllBytes(TempPath("unnamed_1975.bin.unzlib"), data)
         PackInto("unnamed_1975.bin.unzlib", KitsPathTextBox.Text)
         File.Delete(TempPath("unnamed_1975.bin.unzlib"))
 
-        Using stadium As New BinaryWriter(File.Open(KitsPathTextBox.Text, FileMode.Open))
-            stadium.BaseStream.Position = 1214 + i * 1140
-            stadium.Write(CByte(TextBoxHomeStadium.Text))
-        End Using
         TextBoxHomeStadium.Text = ""
         MessageBox.Show("Kit´s relinked !!", "Done...", MessageBoxButtons.OK)
     End Sub

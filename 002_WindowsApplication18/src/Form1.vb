@@ -79,7 +79,7 @@ Partial Public Class Form1
     ''' It blocks whichever thread calls it. Called from the UI thread, the form stops repainting
     ''' and ignores input until the wait ends.
     ''' </summary>
-    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     ''' <summary>
     ''' These are instance fields, so each Form1 has its own set. All of them start as Nothing, so
     ''' reading Length or indexing one before it is assigned throws NullReferenceException. Arrays
