@@ -74,12 +74,17 @@ Partial Public Class Form1
         listBoxBoots.SelectedIndex = k
     End Sub
 
+    ''' <summary>Sets the control's field on the selected player; with none selected there is nothing to store.</summary>
+    Private Sub StoreOnSelectedPlayer(ByVal control As Control, ByVal value As String)
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
+        CallByName(_ListOfPlayers(listBoxPlayerList.SelectedIndex), PlayerFields()(control), CallType.Let, value)
+    End Sub
+
     ''' <summary>Stores the text of a name, physique or commentary box on the selected player.</summary>
     Private Sub PlayerText_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxPlayerName.TextChanged,
             textBoxPlayerShirtName.TextChanged, textBoxPlayerSpacing.TextChanged, textBoxHeight.TextChanged,
             textBoxWeight.TextChanged, textBoxCommentary.TextChanged
-        If listBoxPlayerList.SelectedIndex < 0 Then Return
-        CallByName(_ListOfPlayers(listBoxPlayerList.SelectedIndex), PlayerFields()(sender), CallType.Let, DirectCast(sender, TextBox).Text)
+        StoreOnSelectedPlayer(sender, DirectCast(sender, TextBox).Text)
     End Sub
 
     ''' <summary>Stores a combo box's SelectedIndex, which is the value itself, on the selected player.</summary>
@@ -89,8 +94,7 @@ Partial Public Class Form1
             comboBoxDKStyle.SelectedIndexChanged, comboBoxDribbleStyle.SelectedIndexChanged, comboBoxFKStyle.SelectedIndexChanged,
             comboBoxPKStyle.SelectedIndexChanged, comboBoxGoalCeleb1.SelectedIndexChanged, comboBoxGoalCeleb2.SelectedIndexChanged,
             comboBoxNationality.SelectedIndexChanged
-        If listBoxPlayerList.SelectedIndex < 0 Then Return
-        CallByName(_ListOfPlayers(listBoxPlayerList.SelectedIndex), PlayerFields()(sender), CallType.Let, DirectCast(sender, ComboBox).SelectedIndex.ToString())
+        StoreOnSelectedPlayer(sender, DirectCast(sender, ComboBox).SelectedIndex.ToString())
     End Sub
 
     ''' <summary>
@@ -117,23 +121,20 @@ Partial Public Class Form1
             checkBoxenforcer.CheckedChanged, checkBoxlongRanger.CheckedChanged, checkBoxincisiveRun.CheckedChanged,
             checkBoxcutBackPass.CheckedChanged, checkBoxBoxtoBox.CheckedChanged, checkBoxearlyCross.CheckedChanged,
             checkBoxpinpointPass.CheckedChanged, checkboxmazingRun.CheckedChanged, checkBoxspeedMerchant.CheckedChanged
-        If listBoxPlayerList.SelectedIndex < 0 Then Return
-        CallByName(_ListOfPlayers(listBoxPlayerList.SelectedIndex), PlayerFields()(sender), CallType.Let, DirectCast(sender, CheckBox).Checked.ToString())
+        StoreOnSelectedPlayer(sender, DirectCast(sender, CheckBox).Checked.ToString())
     End Sub
 
     ''' <summary>
-    ''' Same steps as the speed handler, storing the text in the box's own field: attack, defence,
-    ''' body, stamina, teamwork, gkskill, mentality, aggression, technique, jump or header.
+    ''' Same checks as the speed handler, storing the text on the selected player in the box's own
+    ''' field: attack, defence, body, stamina, teamwork, gkskill, mentality, aggression, technique,
+    ''' jump or header.
     ''' </summary>
     Private Sub Rating_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles textBoxAttack.TextChanged,
             textBoxDefence.TextChanged, textBoxBalance.TextChanged, textBoxStamina.TextChanged, textBoxTeamWork.TextChanged,
             textBoxGKSkill.TextChanged, textBoxMentality.TextChanged, textBoxAgression.TextChanged, textBoxTechnique.TextChanged,
             textBoxJump.TextChanged, textBoxHeading.TextChanged
-        If listBoxPlayerList.SelectedIndex < 0 Then Return
-        Dim lol As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         Dim tB As TextBox = DirectCast(sender, TextBox)
-        CallByName(lol, PlayerFields()(tB), CallType.Let, tB.Text)
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        StoreOnSelectedPlayer(tB, tB.Text)
 
         tB.BackColor = Color.White
         Dim rating As Integer
