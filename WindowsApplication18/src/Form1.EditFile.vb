@@ -235,7 +235,7 @@ Partial Public Class Form1
             lop.pkstyle = p7.PK()
             _ListOfPlayers.Add(lop)
 
-            Math.Max(System.Threading.Interlocked.Increment(loop1), loop1 - 1)
+            loop1 += 1
         Next
         listBoxSortetAlphaPlayer.Sorted = True
 
@@ -257,7 +257,7 @@ Partial Public Class Form1
 
             Me.listBoxLeagues.Items.Add(p3.Name)
             Me.listboxLeague1.Items.Add(p3.Name)
-            Math.Max(System.Threading.Interlocked.Increment(x), x - 1)
+            x += 1
         Next
 
 
@@ -279,7 +279,7 @@ Partial Public Class Form1
             lop.name = p3.Name
             _ListOfPlayers.Add(lop)
 
-            Math.Max(System.Threading.Interlocked.Increment(a), a - 1)
+            a += 1
         Next
 
         Me.listBoxTeams2.SelectedIndex = 0
@@ -344,7 +344,7 @@ Partial Public Class Form1
             lop.shirtname = p3.Shirts
             _ListOfPlayers.Add(lop)
 
-            Math.Max(System.Threading.Interlocked.Increment(a), a - 1)
+            a += 1
         Next
 
         For tName As Integer = 0 To 680
@@ -482,7 +482,7 @@ Partial Public Class Form1
 
             System.Buffer.BlockCopy(binaer, 0, bin, 682 + i * 220, 220)
 
-            Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+            i += 1
         Next
         ' The file is rewritten after each pass, so a later pass starts from a file that already
         ' holds the earlier changes.
@@ -503,7 +503,7 @@ Partial Public Class Form1
 
             System.Buffer.BlockCopy(binaer, 0, bin, 682 + i * 220, 220)
 
-            Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+            i += 1
         Next
         System.IO.File.WriteAllBytes(Me.TextBoxPfad_PES2010_OF.Text, bin)
 
@@ -526,7 +526,7 @@ Partial Public Class Form1
 
             System.Buffer.BlockCopy(binaer, 0, bin, 688 + a * 220, 220)
 
-            Math.Max(System.Threading.Interlocked.Increment(a), a - 1)
+            a += 1
         Next
         System.IO.File.WriteAllBytes(Me.TextBoxPfad_PES2010_OF.Text, bin)
 
@@ -549,7 +549,7 @@ Partial Public Class Form1
 
             System.Buffer.BlockCopy(binaer, 0, bin, 688 + i * 220, 220)
 
-            Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+            i += 1
         Next
         System.IO.File.WriteAllBytes(Me.TextBoxPfad_PES2010_OF.Text, bin)
 
@@ -662,7 +662,7 @@ Partial Public Class Form1
             System.Buffer.BlockCopy(binaer, 0, bin, 680 + c * 220, 220)
 
 
-            Math.Max(System.Threading.Interlocked.Increment(c), c - 1)
+            c += 1
         Next
         System.IO.File.WriteAllBytes(Me.TextBoxPfad_PES2010_OF.Text, bin)
 
@@ -774,7 +774,7 @@ Partial Public Class Form1
             System.Buffer.BlockCopy(binaer, 0, bin, 680 + c * 220, 220)
 
 
-            Math.Max(System.Threading.Interlocked.Increment(c), c - 1)
+            c += 1
         Next
 
         System.IO.File.WriteAllBytes(Me.TextBoxPfad_PES2010_OF.Text, bin)

@@ -111,7 +111,7 @@ Partial Public Class Form1
                     ' The buffer goes back to the exact offset it was read from, so the record
                     ' position does not shift.
                     Buffer.BlockCopy(writenormalname, 0, playerdata, 401080 + 126 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -139,7 +139,7 @@ Partial Public Class Form1
                     ' Only 8 of the 148 bytes are copied back, so at most the bytes from +122 to
                     ' +129 of this record can change.
                     Buffer.BlockCopy(writefissaoflag, 0, playerdata, 401080 + 122 + ((i) * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -164,7 +164,7 @@ Partial Public Class Form1
                     playerneuingame1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writeingame, 0, playerdata, 401080 + 52 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -190,7 +190,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writenormalname2, 0, playerdata, 76 + ((i) * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -215,7 +215,7 @@ Partial Public Class Form1
 
                     ' Only 8 bytes go back, at 1196 + i * 1140 up to 7 bytes beyond it.
                     Buffer.BlockCopy(writefissaoflag2, 0, playerdata, 1196 + ((i) * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -239,7 +239,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.injury
 
                     Buffer.BlockCopy(writenormalname, 0, playerdata, 401080 + 126 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -261,7 +261,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag, 0, playerdata, 401080 + 122 + ((i) * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -283,7 +283,7 @@ Partial Public Class Form1
                     playerneuingame1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writeingame, 0, playerdata, 401080 + 52 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -306,7 +306,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writenormalname2, 0, playerdata, 146 + ((i) * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -328,7 +328,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag2, 0, playerdata, 1196 + ((i) * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -350,7 +350,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.injury
 
                     Buffer.BlockCopy(writenormalname, 0, playerdata, 401080 + 126 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -372,7 +372,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag, 0, playerdata, 401080 + 122 + ((i) * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -394,7 +394,7 @@ Partial Public Class Form1
                     playerneuingame1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writeingame, 0, playerdata, 401080 + 52 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -417,7 +417,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writenormalname2, 0, playerdata, 216 + ((i) * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -439,7 +439,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag2, 0, playerdata, 1196 + ((i) * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -461,7 +461,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.injury
 
                     Buffer.BlockCopy(writenormalname, 0, playerdata, 401080 + 126 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -483,7 +483,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag, 0, playerdata, 401080 + 122 + ((i) * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -505,7 +505,7 @@ Partial Public Class Form1
                     playerneuingame1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writeingame, 0, playerdata, 401080 + 52 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -528,7 +528,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writenormalname2, 0, playerdata, 286 + ((i) * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -550,7 +550,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag2, 0, playerdata, 1196 + ((i) * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -572,7 +572,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.injury
 
                     Buffer.BlockCopy(writenormalname, 0, playerdata, 401080 + 126 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -594,7 +594,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag, 0, playerdata, 401080 + 122 + ((i) * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -616,7 +616,7 @@ Partial Public Class Form1
                     playerneuingame1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writeingame, 0, playerdata, 401080 + 52 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -639,7 +639,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writenormalname2, 0, playerdata, 356 + ((i) * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -661,7 +661,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag2, 0, playerdata, 1196 + ((i) * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -683,7 +683,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.injury
 
                     Buffer.BlockCopy(writenormalname, 0, playerdata, 401080 + 126 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -705,7 +705,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag, 0, playerdata, 401080 + 122 + ((i) * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -727,7 +727,7 @@ Partial Public Class Form1
                     playerneuingame1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writeingame, 0, playerdata, 401080 + 52 + ((i) * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -750,7 +750,7 @@ Partial Public Class Form1
                     playernewnormalname1.Name = NewPlayer.name
 
                     Buffer.BlockCopy(writenormalname2, 0, playerdata, 776 + ((i) * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
@@ -772,7 +772,7 @@ Partial Public Class Form1
                     playernewfissaoflag1.Name = NewPlayer.shirtname
 
                     Buffer.BlockCopy(writefissaoflag2, 0, playerdata, 1196 + ((i) * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
 
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)

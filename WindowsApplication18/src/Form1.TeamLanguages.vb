@@ -53,10 +53,8 @@ Partial Public Class Form1
                 ' This handler never clears _ListOfPlayers, so each reload appends another 341
                 ' entries after whatever it already holds.
                 _ListOfPlayers.Add(lop)
-                ' The result of Math.Max is discarded; only the side effect of
-                ' Interlocked.Increment counts. It adds 1 to i on top of the loop's own step, so
-                ' each pass advances i by 2.
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                ' This adds 1 to i on top of the loop's own step, so each pass advances i by 2.
+                i += 1
             Next
             ' The list holds exactly 341 entries here, so index 0 always exists. Setting it raises
             ' SelectedIndexChanged on listBoxTeamList.
@@ -99,7 +97,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -139,7 +137,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -180,7 +178,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -221,7 +219,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -262,7 +260,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -300,7 +298,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -337,7 +335,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -374,7 +372,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -412,7 +410,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -450,7 +448,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -487,7 +485,7 @@ Partial Public Class Form1
                 lop.name = pPlayerName.Name
 
                 _ListOfPlayers.Add(lop)
-                Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             listBoxTeamList.SelectedIndex = 0
         End If
@@ -526,7 +524,7 @@ Partial Public Class Form1
             lop.name = pPlayerName.Name
 
             _ListOfPlayers.Add(lop)
-            Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+            i += 1
         Next
 
         ' This is the France block, so entries 341 to 681 come from base 2774882.
@@ -546,7 +544,7 @@ Partial Public Class Form1
             lop2.name = pPlayerName2.Name
 
             _ListOfPlayers.Add(lop2)
-            Math.Max(System.Threading.Interlocked.Increment(i2), i2 - 1)
+            i2 += 1
         Next
 
         ' This is the German block, so entries 682 to 1022 come from base 2774952.
@@ -566,7 +564,7 @@ Partial Public Class Form1
             lop3.name = pPlayerName3.Name
 
             _ListOfPlayers.Add(lop3)
-            Math.Max(System.Threading.Interlocked.Increment(i3), i3 - 1)
+            i3 += 1
         Next
 
         ' This is the Italy block, so entries 1023 to 1363 come from base 2775022.
@@ -586,7 +584,7 @@ Partial Public Class Form1
             lop4.name = pPlayerName4.Name
 
             _ListOfPlayers.Add(lop4)
-            Math.Max(System.Threading.Interlocked.Increment(i4), i4 - 1)
+            i4 += 1
         Next
 
         ' This is the Spain block, so entries 1364 to 1704 come from base 2775092.
@@ -606,7 +604,7 @@ Partial Public Class Form1
             lop5.name = pPlayerName5.Name
 
             _ListOfPlayers.Add(lop5)
-            Math.Max(System.Threading.Interlocked.Increment(i5), i5 - 1)
+            i5 += 1
         Next
 
         ' This is the Portugal block, so entries 1705 to 2045 come from base 2775512.
@@ -626,7 +624,7 @@ Partial Public Class Form1
             lop6.name = pPlayerName6.Name
 
             _ListOfPlayers.Add(lop6)
-            Math.Max(System.Threading.Interlocked.Increment(i6), i6 - 1)
+            i6 += 1
         Next
 
         ' Unchecking all boxes after the load keeps the combined list intact. Each CheckedChanged

@@ -112,9 +112,8 @@ Partial Public Class Form1
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401206 + (i * 148), 148)
                     ' The loop still makes only one pass. This increment and the one from Next
-                    ' both move i past the end bound, which equals the start bound. The value
-                    ' Math.Max returns is discarded.
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    ' both move i past the end bound, which equals the start bound.
+                    i += 1
                 Next
                 ' The whole array overwrites the .unzlib file, so the next block and the
                 ' compression step both start from these bytes.
@@ -151,7 +150,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401202 + (i * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -186,7 +185,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401132 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -222,7 +221,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 76 + (i * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -259,7 +258,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 1196 + (i * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -294,7 +293,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401206 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -324,7 +323,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401202 + (i * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -356,7 +355,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401132 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -390,7 +389,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 146 + (i * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -421,7 +420,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 1196 + (i * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -451,7 +450,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401206 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -481,7 +480,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401202 + (i * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -513,7 +512,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401132 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -547,7 +546,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 216 + (i * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -578,7 +577,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 1196 + (i * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -609,7 +608,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401206 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -639,7 +638,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401202 + (i * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -671,7 +670,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401132 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -705,7 +704,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 286 + (i * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -736,7 +735,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 1196 + (i * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -767,7 +766,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401206 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -797,7 +796,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401202 + (i * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -829,7 +828,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401132 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -859,7 +858,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 356 + (i * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -888,7 +887,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 1196 + (i * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -917,7 +916,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401206 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -947,7 +946,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401202 + (i * 148), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -979,7 +978,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 401132 + (i * 148), 148)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -1014,7 +1013,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 776 + (i * 1140), 1140)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
@@ -1045,7 +1044,7 @@ Partial Public Class Form1
                     '//////////////////////////////////////////////////////////////
 
                     Buffer.BlockCopy(_byteCopyArray, 0, _byteArray, 1196 + (i * 1140), 8)
-                    Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
+                    i += 1
                 Next
                 File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", _byteArray)
             End If
