@@ -9,17 +9,12 @@ Partial Public Class Form1
     ''' steps for their own field.
     ''' </summary>
     Private Sub textBoxSpeed_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxSpeed.TextChanged
-        Dim lol As ListOfPlayers
-
-
         ' With no player selected (SelectedIndex -1) there is no entry to store the text on.
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         ' This stores the raw text from before the checks below. A clamped or cleared value
         ' reaches the player only because changing Text raises this event again, and that nested
         ' pass stores the new text.
-        lol.topspeed = textBoxSpeed.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).topspeed = textBoxSpeed.Text
 
         ' The checks work on sender rather than on a named box, so this block is the same in every
         ' handler.
@@ -83,11 +78,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in acceleration.
     ''' </summary>
     Private Sub textBoxAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxAcc.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.acceleration = textBoxAcc.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).acceleration = textBoxAcc.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             ' The reset to White, the parse test, the 1–99 clamp and the colour bands work exactly
@@ -134,11 +126,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in response.
     ''' </summary>
     Private Sub textBoxResponse_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxResponse.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.response = textBoxResponse.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).response = textBoxResponse.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -182,11 +171,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in agility.
     ''' </summary>
     Private Sub textBoxAgility_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxAgility.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.agility = textBoxAgility.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).agility = textBoxAgility.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             ' As in the speed handler, a value from 1 to 74 keeps the White set here, and a
@@ -232,11 +218,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in dribleacc.
     ''' </summary>
     Private Sub textBoxDribleAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxDribleAcc.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.dribleacc = textBoxDribleAcc.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).dribleacc = textBoxDribleAcc.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -280,11 +263,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in driblespeed.
     ''' </summary>
     Private Sub textBoxDribleSpd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxDribleSpd.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.driblespeed = textBoxDribleSpd.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).driblespeed = textBoxDribleSpd.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -328,11 +308,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in shortpassacc.
     ''' </summary>
     Private Sub textBoxShortPassAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShortPassAcc.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.shortpassacc = textBoxShortPassAcc.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).shortpassacc = textBoxShortPassAcc.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             ' As in the speed handler, "abc" clears the box, "0" becomes "1" and "120" becomes
@@ -378,11 +355,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in shortpassspd.
     ''' </summary>
     Private Sub textBoxShortPassSpd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShortPassSpd.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.shortpassspd = textBoxShortPassSpd.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).shortpassspd = textBoxShortPassSpd.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -426,11 +400,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in longpassacc.
     ''' </summary>
     Private Sub textBoxLongPassAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxLongPassAcc.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.longpassacc = textBoxLongPassAcc.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).longpassacc = textBoxLongPassAcc.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -474,11 +445,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in longpassspeed.
     ''' </summary>
     Private Sub textBoxLongPassSpd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxLongPassSpd.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.longpassspeed = textBoxLongPassSpd.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).longpassspeed = textBoxLongPassSpd.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -522,11 +490,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in shotacc.
     ''' </summary>
     Private Sub textBoxShotAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShotAcc.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.shotacc = textBoxShotAcc.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).shotacc = textBoxShotAcc.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -570,11 +535,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in shotpower.
     ''' </summary>
     Private Sub textBoxShotPwr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShotPwr.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.shotpower = textBoxShotPwr.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).shotpower = textBoxShotPwr.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -618,11 +580,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in shottech.
     ''' </summary>
     Private Sub textBoxShotTech_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShotTech.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.shottech = textBoxShotTech.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).shottech = textBoxShotTech.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
@@ -666,11 +625,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in fkacc.
     ''' </summary>
     Private Sub textBoxFKAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxFKAcc.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.fkacc = textBoxFKAcc.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).fkacc = textBoxFKAcc.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             ' As in the speed handler, a number beyond the Int32 range is cleared by the Catch,
@@ -716,11 +672,8 @@ Partial Public Class Form1
     ''' Same steps as the speed handler, storing the text in swerve.
     ''' </summary>
     Private Sub textBoxSwerveCurving_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxSwerveCurving.TextChanged
-        Dim lol As ListOfPlayers
         If listBoxPlayerList.SelectedIndex < 0 Then Return
-        lol = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        lol.swerve = textBoxSwerveCurving.Text
-        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = lol
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex).swerve = textBoxSwerveCurving.Text
         If TypeOf sender Is TextBox Then
             Dim tB As TextBox = DirectCast(sender, TextBox)
             tB.BackColor = Color.White
