@@ -293,7 +293,7 @@ Partial Public Class Form1
         Dim bin As New BinaryReader(ofdlg.OpenFile, System.Text.Encoding.Default)
 
         For PlayerAgex As Integer = 0 To 14264
-            bin.BaseStream.Position = CInt(854 + PlayerAgex * 220)
+            bin.BaseStream.Position = 854 + PlayerAgex * 220
             ' The age is stored as an offset from 15, so a stored 10 is shown as 25. The save
             ' handler writes textBoxAge minus 15 to the same offset, 854 + n * 220, so both places
             ' must use the same base.
@@ -302,7 +302,7 @@ Partial Public Class Form1
         Next
 
         For pN As Integer = 0 To 14264
-            bin.BaseStream.Position = CInt(636 + pN * 220)
+            bin.BaseStream.Position = 636 + pN * 220
             ' BinaryReader reads UInt16 values little-endian, low byte first.
             Me.listBoxPlayerID.Items.Add(bin.ReadUInt16)
 
@@ -310,7 +310,7 @@ Partial Public Class Form1
 
         'face
         For fL As Integer = 0 To 14264
-            bin.BaseStream.Position = CInt(800 + fL * 220)
+            bin.BaseStream.Position = 800 + fL * 220
             ' The face list shows the stored UInt16 plus 258, so a stored 0 is shown as 258. The
             ' save handler does not write faces back.
             Me.listBoxFaces.Items.Add(bin.ReadUInt16 + 258)
@@ -318,7 +318,7 @@ Partial Public Class Form1
 
         'hair
         For hL As Integer = 0 To 14264
-            bin.BaseStream.Position = CInt(802 + hL * 220)
+            bin.BaseStream.Position = 802 + hL * 220
             ' The hair list shows the stored UInt16 plus 3832, so a stored 5 is shown as 3837. The
             ' save handler does not write hair back.
             Me.listBoxHair.Items.Add(bin.ReadUInt16 + 3832)
@@ -327,7 +327,7 @@ Partial Public Class Form1
 
         'Boots
         For bL As Integer = 0 To 14264
-            bin.BaseStream.Position = CInt(840 + bL * 220)
+            bin.BaseStream.Position = 840 + bL * 220
             Me.listBoxBoots.Items.Add(bin.ReadUInt16)
         Next
 
@@ -349,7 +349,7 @@ Partial Public Class Form1
 
         For tName As Integer = 0 To 680
             ' Team IDs are 681 UInt16 values with a stride of 1896 bytes, starting at 2016416.
-            bin.BaseStream.Position = CInt(2016416 + tName * 1896)
+            bin.BaseStream.Position = 2016416 + tName * 1896
             Me.listBoxTeamID.Items.Add(bin.ReadUInt16)
 
         Next
@@ -357,14 +357,14 @@ Partial Public Class Form1
 
         For cList As Integer = 0 To 399
             ' 400 chant entries with a stride of 140 bytes, one byte each.
-            bin.BaseStream.Position = CInt(5204306 + cList * 140)
+            bin.BaseStream.Position = 5204306 + cList * 140
             Me.ListBoxLoadChants.Items.Add(bin.ReadByte)
 
         Next
 
         For cList As Integer = 0 To 340
             ' 341 stadium entries with a stride of 1140 bytes, one byte each.
-            bin.BaseStream.Position = CInt(2775950 + cList * 1140)
+            bin.BaseStream.Position = 2775950 + cList * 1140
             Me.listBoxHomeStadium.Items.Add(bin.ReadByte)
 
         Next
@@ -792,7 +792,7 @@ Partial Public Class Form1
         For loop3 As Integer = Me.listBoxPlayerList.SelectedIndex To Me.listBoxPlayerList.SelectedIndex
 
 
-            bw.BaseStream.Position = CInt(854 + loop3 * 220)
+            bw.BaseStream.Position = 854 + loop3 * 220
             ' Subtracting 15 gives an Integer, and And &HFF folds it back into one byte. For
             ' example, 25 is stored as 10, and 14 is stored as 255.
             bw.Write(CByte((newage - 15) And &HFF))

@@ -188,7 +188,7 @@ Partial Public Class Form1
             Name = _ListOfPlayers(offset)
             ' Records are 220 bytes apart starting at &H12A. For example, offset 2 starts at 298 +
             ' 440 = 738. A record that runs past the end of fullDb makes BlockCopy throw.
-            System.Buffer.BlockCopy(fullDb, Int(&H12A) + (offset * 220), myPlayerData, 0, 220)
+            System.Buffer.BlockCopy(fullDb, &H12A + (offset * 220), myPlayerData, 0, 220)
 
             player = New PESLib.Player.Player(myPlayerData)
             nameData = New PESLib.Player.PlayerName
@@ -199,7 +199,7 @@ Partial Public Class Form1
             basicData = New PESLib.Player.BasicSettings
             basicData.Injury = Name.injury
             basicData.Nationality = Name.nationality
-            System.Buffer.BlockCopy(myPlayerData, 0, fullDb, Int(&H12A) + (offset * 220), 220)
+            System.Buffer.BlockCopy(myPlayerData, 0, fullDb, &H12A + (offset * 220), 220)
             offset += 1
         Next
 
@@ -345,7 +345,7 @@ Partial Public Class Form1
         ' so on that the passes above skipped. With a single player, none of them run.
         For offset As Integer = 1 To listBoxPlayerList.Items.Count - 1 Step +1
             Name = _ListOfPlayers(offset)
-            System.Buffer.BlockCopy(fullDb, Int(&H12A) + (offset * 220), myPlayerData, 0, 220)
+            System.Buffer.BlockCopy(fullDb, &H12A + (offset * 220), myPlayerData, 0, 220)
 
             player = New PESLib.Player.Player(myPlayerData)
 

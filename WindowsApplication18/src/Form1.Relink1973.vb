@@ -45,7 +45,7 @@ Partial Public Class Form1
 
             ' The tool runs inside Temp, so it gets a copy there while the chosen file itself
             ' stays untouched until the repack is done.
-            My.Computer.FileSystem.CopyFile(ChantsPathTextBox.Text.ToString, Application.StartupPath + "/Temp/unnamed_1973.bin")
+            My.Computer.FileSystem.CopyFile(ChantsPathTextBox.Text, Application.StartupPath + "/Temp/unnamed_1973.bin")
 
             Dim extract As New System.Diagnostics.Process
             extract.StartInfo.WorkingDirectory = Application.StartupPath + "/Temp/"
@@ -825,9 +825,9 @@ Partial Public Class Form1
             ' MoveFile below is called without overwrite and throws if the target exists, so the
             ' chosen file is deleted first. From here until the move completes, the repacked file
             ' in Temp is the only copy of the data.
-            My.Computer.FileSystem.DeleteFile(ChantsPathTextBox.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(ChantsPathTextBox.Text)
 
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "/Temp/unnamed_1973.bin", ChantsPathTextBox.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "/Temp/unnamed_1973.bin", ChantsPathTextBox.Text)
 
             ' Cleared so that the next run needs a fresh stadium number.
             TextBoxHomeStadium.Text = ""

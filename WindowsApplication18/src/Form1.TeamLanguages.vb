@@ -650,108 +650,108 @@ Partial Public Class Form1
     ''' box does not change the list item. Every attribute handler below works the same way.
     ''' </summary>
     Private Sub ListBox1_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerAttack.SelectedIndexChanged
-        textBoxAttack.Text = listBoxPlayerAttack.Text.ToString()
+        textBoxAttack.Text = listBoxPlayerAttack.Text
     End Sub
 
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPLayerDefence.SelectedIndexChanged
-        textBoxDefence.Text = listBoxPLayerDefence.Text.ToString()
+        textBoxDefence.Text = listBoxPLayerDefence.Text
     End Sub
 
     Private Sub ListBox3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPLayerBalance.SelectedIndexChanged
-        textBoxBalance.Text = listBoxPLayerBalance.Text.ToString()
+        textBoxBalance.Text = listBoxPLayerBalance.Text
     End Sub
 
     Private Sub listBoxPlayerStamina_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerStamina.SelectedIndexChanged
-        textBoxStamina.Text = listBoxPlayerStamina.Text.ToString()
+        textBoxStamina.Text = listBoxPlayerStamina.Text
     End Sub
 
     Private Sub listBoxPlayerSpeed_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerSpeed.SelectedIndexChanged
-        textBoxSpeed.Text = listBoxPlayerSpeed.Text.ToString()
+        textBoxSpeed.Text = listBoxPlayerSpeed.Text
     End Sub
 
     Private Sub listBoxPlayerAccerlation_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerAccerlation.SelectedIndexChanged
-        textBoxAcc.Text = listBoxPlayerAccerlation.Text.ToString()
+        textBoxAcc.Text = listBoxPlayerAccerlation.Text
     End Sub
 
     Private Sub listBoxPlayerResponse_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerResponse.SelectedIndexChanged
-        textBoxResponse.Text = listBoxPlayerResponse.Text.ToString()
+        textBoxResponse.Text = listBoxPlayerResponse.Text
     End Sub
 
     Private Sub listBoxPlayerAgility_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerAgility.SelectedIndexChanged
-        textBoxAgility.Text = listBoxPlayerAgility.Text.ToString()
+        textBoxAgility.Text = listBoxPlayerAgility.Text
     End Sub
 
     Private Sub listBoxPlayerDribbAcc_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerDribbAcc.SelectedIndexChanged
-        textBoxDribleAcc.Text = listBoxPlayerDribbAcc.Text.ToString()
+        textBoxDribleAcc.Text = listBoxPlayerDribbAcc.Text
     End Sub
 
     Private Sub listBoxPlayerDribSpeed_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerDribSpeed.SelectedIndexChanged
-        textBoxDribleSpd.Text = listBoxPlayerDribSpeed.Text.ToString()
+        textBoxDribleSpd.Text = listBoxPlayerDribSpeed.Text
     End Sub
 
     Private Sub listBoxPlayerShortPassAcc_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerShortPassAcc.SelectedIndexChanged
-        textBoxShortPassAcc.Text = listBoxPlayerShortPassAcc.Text.ToString()
+        textBoxShortPassAcc.Text = listBoxPlayerShortPassAcc.Text
     End Sub
 
     Private Sub listBoxPlayerShortPassSpeed_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerShortPassSpeed.SelectedIndexChanged
-        textBoxShortPassSpd.Text = listBoxPlayerShortPassSpeed.Text.ToString()
+        textBoxShortPassSpd.Text = listBoxPlayerShortPassSpeed.Text
     End Sub
 
     Private Sub listBoxPlayerLongPassAcc_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerLongPassAcc.SelectedIndexChanged
-        textBoxLongPassAcc.Text = listBoxPlayerLongPassAcc.Text.ToString()
+        textBoxLongPassAcc.Text = listBoxPlayerLongPassAcc.Text
     End Sub
 
     Private Sub listBoxPlayerLongPassSpeed_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerLongPassSpeed.SelectedIndexChanged
-        textBoxLongPassSpd.Text = listBoxPlayerLongPassSpeed.Text.ToString()
+        textBoxLongPassSpd.Text = listBoxPlayerLongPassSpeed.Text
     End Sub
 
     Private Sub listBoxPlayerShootAcc_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerShootAcc.SelectedIndexChanged
-        textBoxShotAcc.Text = listBoxPlayerShootAcc.Text.ToString()
+        textBoxShotAcc.Text = listBoxPlayerShootAcc.Text
     End Sub
 
     Private Sub listBoxPlayerShootPower_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerShootPower.SelectedIndexChanged
-        textBoxShotPwr.Text = listBoxPlayerShootPower.Text.ToString()
+        textBoxShotPwr.Text = listBoxPlayerShootPower.Text
     End Sub
 
     Private Sub listBoxPlayerShootTech_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerShootTech.SelectedIndexChanged
-        textBoxShotTech.Text = listBoxPlayerShootTech.Text.ToString()
+        textBoxShotTech.Text = listBoxPlayerShootTech.Text
     End Sub
 
     Private Sub listBoxPlayerFreeKick_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerFreeKick.SelectedIndexChanged
-        textBoxFKAcc.Text = listBoxPlayerFreeKick.Text.ToString()
+        textBoxFKAcc.Text = listBoxPlayerFreeKick.Text
     End Sub
 
     Private Sub listBoxPlayerCurving_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerCurving.SelectedIndexChanged
-        textBoxSwerveCurving.Text = listBoxPlayerCurving.Text.ToString()
+        textBoxSwerveCurving.Text = listBoxPlayerCurving.Text
     End Sub
 
     Private Sub listBoxPlayerHeading_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerHeading.SelectedIndexChanged
-        textBoxHeading.Text = listBoxPlayerHeading.Text.ToString()
+        textBoxHeading.Text = listBoxPlayerHeading.Text
     End Sub
 
     Private Sub ListBoxPlayerJump_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListBoxPlayerJump.SelectedIndexChanged
-        textBoxJump.Text = ListBoxPlayerJump.Text.ToString()
+        textBoxJump.Text = ListBoxPlayerJump.Text
     End Sub
 
     Private Sub listBoxPlayerTech_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerTech.SelectedIndexChanged
-        textBoxTechnique.Text = listBoxPlayerTech.Text.ToString()
+        textBoxTechnique.Text = listBoxPlayerTech.Text
     End Sub
 
     Private Sub listBoxPlayerAggression_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerAggression.SelectedIndexChanged
-        textBoxAgression.Text = listBoxPlayerAggression.Text.ToString()
+        textBoxAgression.Text = listBoxPlayerAggression.Text
     End Sub
 
     Private Sub listBoxPlayerMentality_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerMentality.SelectedIndexChanged
-        textBoxMentality.Text = listBoxPlayerMentality.Text.ToString()
+        textBoxMentality.Text = listBoxPlayerMentality.Text
     End Sub
 
     Private Sub listBoxPlayerGoalkeeperSkill_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerGoalkeeperSkill.SelectedIndexChanged
-        textBoxGKSkill.Text = listBoxPlayerGoalkeeperSkill.Text.ToString()
+        textBoxGKSkill.Text = listBoxPlayerGoalkeeperSkill.Text
     End Sub
 
     Private Sub listBoxPlayerTeamWork_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerTeamWork.SelectedIndexChanged
 
-        textBoxTeamWork.Text = listBoxPlayerTeamWork.Text.ToString()
+        textBoxTeamWork.Text = listBoxPlayerTeamWork.Text
     End Sub
 
     ''' <summary>
@@ -760,12 +760,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub listBoxPlayerID_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerID.SelectedIndexChanged
 
-        textBoxPlayerID.Text = listBoxPlayerID.Text.ToString()
+        textBoxPlayerID.Text = listBoxPlayerID.Text
     End Sub
 
     Private Sub listBoxPlayerAge_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerAge.SelectedIndexChanged
 
-        textBoxAge.Text = listBoxPlayerAge.Text.ToString()
+        textBoxAge.Text = listBoxPlayerAge.Text
     End Sub
 
 

@@ -52,7 +52,7 @@ Partial Public Class Form1
             End If
 
             'copy to temp file
-            My.Computer.FileSystem.CopyFile(TextBoxTeamPath.Text.ToString, Application.StartupPath & "/Temp/unnamed_11.bin")
+            My.Computer.FileSystem.CopyFile(TextBoxTeamPath.Text, Application.StartupPath & "/Temp/unnamed_11.bin")
 
             '=============================================
             'now start cmd to zlib the file into unzlib
@@ -1068,7 +1068,7 @@ Partial Public Class Form1
                 ' The home stadium byte sits at 1214 + index * 1140 from the start of the unpacked
                 ' data. For team 5 that is 1214 + 5700 = 6914. 1214 is 18 bytes past the 1196
                 ' window used in the blocks above.
-                bw0.BaseStream.Position = CInt(1214 + (z0 * 1140))
+                bw0.BaseStream.Position = 1214 + (z0 * 1140)
                 bw0.Write(b0)
             Next
             ' Close flushes the written byte and releases the file handle.
@@ -1110,11 +1110,11 @@ Partial Public Class Form1
             '===============================================================
             '===============================================================
 
-            My.Computer.FileSystem.DeleteFile(TextBoxTeamPath.Text.ToString)
+            My.Computer.FileSystem.DeleteFile(TextBoxTeamPath.Text)
             ' MoveFile does not overwrite by default, which is why the user's file is deleted
             ' first. Between the two calls the chosen path holds no file. If the move throws, the
             ' data remains only in Temp.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "/Temp/unnamed_11.bin", TextBoxTeamPath.Text.ToString)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "/Temp/unnamed_11.bin", TextBoxTeamPath.Text)
 
             '===============================================================
             '===============================================================
