@@ -14,13 +14,13 @@ Partial Public Class Form1
         If listBoxTeamList.SelectedIndex < 0 Then Return
         ' FileMode.Open needs the file to exist and throws if it does not. The file is opened
         ' before any of the conversions below run.
-        Dim binr As New BinaryWriter(File.Open(FilePathTextBox.Text, FileMode.Open))
+        Dim bw As New BinaryWriter(File.Open(FilePathTextBox.Text, FileMode.Open))
         color.TextBox12.Text = color.NumericUpDown7.Text
         ' The text is divided as a Double and the result is written back as text. For example, an
         ' input of 100 gives about 12.16 before binäreZahl sees it.
         color.NumericUpDown11.Text = (color.TextBox12.Text / 8.225806451612904)
-        Dim sharp As New NumberBaseConverter
-        color.TextBox12.Text = sharp.binäreZahl(color.NumericUpDown11.Text)
+        Dim converter As New NumberBaseConverter
+        color.TextBox12.Text = converter.binäreZahl(color.NumericUpDown11.Text)
         ' Short binary strings get zeros added on the right, not the left, until they are five
         ' characters long. For example, "11" becomes "11000". A string longer than five characters
         ' is left as it is.
@@ -40,7 +40,7 @@ Partial Public Class Form1
         color.TextBox13.Text = color.TextBox13.Text & color.TextBox12.Text
         color.TextBox14.Text = color.NumericUpDown6.Text
         color.NumericUpDown12.Text = (color.TextBox14.Text / 8.225806451612904)
-        color.TextBox14.Text = sharp.binäreZahl(color.NumericUpDown12.Text)
+        color.TextBox14.Text = converter.binäreZahl(color.NumericUpDown12.Text)
         If color.TextBox14.Text.Length() = 0 Then
             color.TextBox14.Text = color.TextBox14.Text & "00000"
         ElseIf color.TextBox14.Text.Length() = 1 Then
@@ -55,7 +55,7 @@ Partial Public Class Form1
         color.TextBox13.Text = color.TextBox13.Text & color.TextBox14.Text
         color.TextBox15.Text = color.NumericUpDown5.Text
         color.NumericUpDown13.Text = (color.TextBox15.Text / 8.225806451612904)
-        color.TextBox15.Text = sharp.binäreZahl(color.NumericUpDown13.Text)
+        color.TextBox15.Text = converter.binäreZahl(color.NumericUpDown13.Text)
         If color.TextBox15.Text.Length() = 0 Then
             color.TextBox15.Text = color.TextBox15.Text & "00000"
         ElseIf color.TextBox15.Text.Length() = 1 Then
@@ -72,11 +72,11 @@ Partial Public Class Form1
         color.TextBox13.Text = color.TextBox13.Text & "1"
 
         ' TextBox16 holds the first code. It is written at the second position in the loop below.
-        color.TextBox16.Text = sharp.dezimalZahl(color.TextBox13.Text)
+        color.TextBox16.Text = converter.dezimalZahl(color.TextBox13.Text)
 
         color.TextBox21.Text = color.NumericUpDown8.Text
         color.NumericUpDown16.Text = (color.TextBox21.Text / 8.225806451612904)
-        color.TextBox21.Text = sharp.binäreZahl(color.NumericUpDown16.Text)
+        color.TextBox21.Text = converter.binäreZahl(color.NumericUpDown16.Text)
         If color.TextBox21.Text.Length() = 0 Then
             color.TextBox21.Text = color.TextBox21.Text & "00000"
         ElseIf color.TextBox21.Text.Length() = 1 Then
@@ -92,7 +92,7 @@ Partial Public Class Form1
         color.TextBox20.Text = color.TextBox20.Text & color.TextBox21.Text
         color.TextBox19.Text = color.NumericUpDown9.Text
         color.NumericUpDown15.Text = (color.TextBox19.Text / 8.225806451612904)
-        color.TextBox19.Text = sharp.binäreZahl(color.NumericUpDown15.Text)
+        color.TextBox19.Text = converter.binäreZahl(color.NumericUpDown15.Text)
         If color.TextBox19.Text.Length() = 0 Then
             color.TextBox19.Text = color.TextBox19.Text & "00000"
         ElseIf color.TextBox19.Text.Length() = 1 Then
@@ -107,7 +107,7 @@ Partial Public Class Form1
         color.TextBox20.Text = color.TextBox20.Text & color.TextBox19.Text
         color.TextBox18.Text = color.NumericUpDown10.Text
         color.NumericUpDown14.Text = (color.TextBox18.Text / 8.225806451612904)
-        color.TextBox18.Text = sharp.binäreZahl(color.NumericUpDown14.Text)
+        color.TextBox18.Text = converter.binäreZahl(color.NumericUpDown14.Text)
         If color.TextBox18.Text.Length() = 0 Then
             color.TextBox18.Text = color.TextBox18.Text & "00000"
         ElseIf color.TextBox18.Text.Length() = 1 Then
@@ -122,24 +122,24 @@ Partial Public Class Form1
         color.TextBox20.Text = color.TextBox20.Text & color.TextBox18.Text
         color.TextBox20.Text = color.TextBox20.Text & "1"
 
-        color.TextBox17.Text = sharp.dezimalZahl(color.TextBox20.Text)
+        color.TextBox17.Text = converter.dezimalZahl(color.TextBox20.Text)
         ' This loop makes a single pass for the selected team.
         For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex Step +1
             ' Team records are 388 bytes apart. For example, team 2 starts this code at 1861322 +
             ' 776 = 1862098.
-            binr.BaseStream.Position = 1861322 + (i * 388)
+            bw.BaseStream.Position = 1861322 + (i * 388)
             ' CType to UInt16 throws if the text is not numeric or is outside 0 to 65535.
             ' BinaryWriter then writes the two bytes little-endian.
-            Dim id = CType(color.TextBox17.Text, UInt16)
-            binr.Write(id)
+            Dim secondCode = CType(color.TextBox17.Text, UInt16)
+            bw.Write(secondCode)
 
 
             ' This second code sits 192 bytes after the first one in the same team record.
-            binr.BaseStream.Position = 1861514 + (i * 388)
-            Dim country = CType(color.TextBox16.Text, UInt16)
-            binr.Write(country)
+            bw.BaseStream.Position = 1861514 + (i * 388)
+            Dim firstCode = CType(color.TextBox16.Text, UInt16)
+            bw.Write(firstCode)
         Next
-        binr.Close()
+        bw.Close()
         color.TextBox17.Text = ""
         color.TextBox20.Text = ""
         color.TextBox18.Text = ""
@@ -150,7 +150,7 @@ Partial Public Class Form1
         color.TextBox14.Text = ""
         color.TextBox15.Text = ""
         color.TextBox16.Text = ""
-        binr.Close()
+        bw.Close()
 
     End Sub
     Private Sub ReadMeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadMeToolStripMenuItem.Click
