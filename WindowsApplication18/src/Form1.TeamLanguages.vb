@@ -649,15 +649,15 @@ Partial Public Class Form1
     ''' Copies the selected item's text into the matching edit box. The copy is one-way: editing the
     ''' box does not change the list item. Every attribute handler below works the same way.
     ''' </summary>
-    Private Sub ListBox1_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerAttack.SelectedIndexChanged
+    Private Sub listBoxPlayerAttack_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPlayerAttack.SelectedIndexChanged
         textBoxAttack.Text = listBoxPlayerAttack.Text
     End Sub
 
-    Private Sub ListBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPLayerDefence.SelectedIndexChanged
+    Private Sub listBoxPLayerDefence_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPLayerDefence.SelectedIndexChanged
         textBoxDefence.Text = listBoxPLayerDefence.Text
     End Sub
 
-    Private Sub ListBox3_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPLayerBalance.SelectedIndexChanged
+    Private Sub listBoxPLayerBalance_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles listBoxPLayerBalance.SelectedIndexChanged
         textBoxBalance.Text = listBoxPLayerBalance.Text
     End Sub
 
