@@ -69,9 +69,7 @@ Partial Public Class Form1
 
 
         kompletniOF = File.ReadAllBytes(ofdlg.FileName)
-        Dim dataname As String
-        dataname = ofdlg.FileName
-        Me.TextBoxPfad_PES2010_OF.Text = dataname
+        Me.TextBoxPfad_PES2010_OF.Text = ofdlg.FileName
         ' _ListOfPlayers, _ListOfLeagues, the main lists and (after BeginUpdate) every list loaded
         ' below are emptied so that loading a second file does not append to the first one.
         _ListOfPlayers.RemoveRange(0, _ListOfPlayers.Count)

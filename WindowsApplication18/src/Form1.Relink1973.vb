@@ -12,7 +12,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1973.Click, ButtonSaveBanner_1973.Click, ButtonSaveChants1973.Click, ButtonSaveChants19731.Click
         If listBoxTeamList.SelectedIndex < 0 Then Return
-        Dim Brushwriter As System.IO.BinaryWriter
+        Dim bw As System.IO.BinaryWriter
         Dim dlg As New OpenFileDialog 'OpenFileDialog-Objekt erstellen
 
         ' The filter only offers files named exactly unnamed_1973.bin. The Temp paths and the tool
@@ -24,10 +24,9 @@ Partial Public Class Form1
 
         If (dlg.ShowDialog() = DialogResult.OK) Then               'Dialog öffnen
 
-            Dim name As String = dlg.FileName           'Datei auswählen
-            ' Later steps read the target path back from this text box, not from name. The text
-            ' box is therefore the path that gets deleted, replaced and reopened at the end.
-            ChantsPathTextBox.Text = name                        'Pfad in TextBox schreiben
+            ' Later steps read the target path back from this text box. The text box is
+            ' therefore the path that gets deleted, replaced and reopened at the end.
+            ChantsPathTextBox.Text = dlg.FileName                        'Pfad in TextBox schreiben
 
             ' CopyFile below is called without overwrite and throws if the Temp copy already
             ' exists, so any leftover copy is removed first.
@@ -778,29 +777,29 @@ Partial Public Class Form1
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", playerdata)
             End If
 
-            Dim NewWrite As Byte
-            Dim nun As Integer
+            Dim stadium As Byte
+            Dim team As Integer
             ' CByte accepts 0 to 255 and rounds fractions to the nearest even number. An empty
             ' or non-numeric text throws InvalidCastException and a value out of range throws
             ' OverflowException, and either happens before the file is opened or replaced.
-            NewWrite = CByte(TextBoxHomeStadium.Text)
+            stadium = CByte(TextBoxHomeStadium.Text)
 
             ' FileMode.Open requires the file to exist and writes over bytes in place without
             ' changing the file length. The file is the unpacked copy, before it is packed again.
-            Brushwriter = New System.IO.BinaryWriter(File.Open(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", FileMode.Open))
+            bw = New System.IO.BinaryWriter(File.Open(Application.StartupPath & "\Temp\unnamed_1973.bin.unzlib", FileMode.Open))
 
             ' Runs once, for the selected team.
-            For nun = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
+            For team = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 
-                ' For nun = 2 the position is 1214 + 2 * 1140 = 3494. A position past the end of
+                ' For team = 2 the position is 1214 + 2 * 1140 = 3494. A position past the end of
                 ' the file extends the file when the byte is written.
-                Brushwriter.BaseStream.Position = 1214 + (nun * 1140)
+                bw.BaseStream.Position = 1214 + (team * 1140)
 
-                Brushwriter.Write((NewWrite))
+                bw.Write(stadium)
 
-            Next nun
+            Next team
 
-            Brushwriter.Close()
+            bw.Close()
 
             Dim compress As New System.Diagnostics.Process
             compress.StartInfo.WorkingDirectory = Application.StartupPath + "/Temp/"

@@ -29,14 +29,9 @@ Partial Public Class Form1
         ' All work sits inside this branch. Cancelling the dialog leaves both the Temp folder and
         ' the user's file untouched.
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            'Get Filename
-            Dim sFileName As String
-
-            'Set Value
-            sFileName = OpenFileDialog1.FileName
             ' Later steps read the path back from this text box. It serves as the copy source at
             ' the start and as the target that is replaced at the end.
-            TextBoxTeamPath.Text = sFileName
+            TextBoxTeamPath.Text = OpenFileDialog1.FileName
 
             ' CopyFile below does not overwrite by default and throws if the destination exists. A
             ' copy left in Temp by an earlier run is therefore removed first.
@@ -56,20 +51,20 @@ Partial Public Class Form1
 
             '=============================================
             'now start cmd to zlib the file into unzlib
-            Dim proc23 As New Process
+            Dim extract As New Process
             ' wenn der dos befehl in einem bestimmten Verzeichniss ausgeführt
             ' werden soll kann dies so angegeben werden.
-            proc23.StartInfo.WorkingDirectory = Application.StartupPath & "/Temp/"
-            proc23.StartInfo.FileName = "zlibtool.exe"
+            extract.StartInfo.WorkingDirectory = Application.StartupPath & "/Temp/"
+            extract.StartInfo.FileName = "zlibtool.exe"
             ' The -d switch decompresses. All following blocks read the result from Temp under the
             ' name unnamed_11.bin.unzlib, so the tool must produce exactly that name.
-            proc23.StartInfo.Arguments = "unnamed_11.bin -d"
-            proc23.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            proc23.Start()
+            extract.StartInfo.Arguments = "unnamed_11.bin -d"
+            extract.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            extract.Start()
             ' das Programm wartet bis das Kommando beendet worden ist.
-            proc23.WaitForExit()
+            extract.WaitForExit()
             ' erst dann wird hier weitergemacht
-            proc23.Close()
+            extract.Close()
 
             '===============================================================================
             '===============================================================================
@@ -101,7 +96,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim BirthPlace As New PESLib.Player.PlayerName
 
@@ -140,7 +135,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -175,7 +170,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -211,7 +206,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -248,7 +243,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -283,7 +278,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim BirthPlace As New PESLib.Player.PlayerName
 
@@ -313,7 +308,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -345,7 +340,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -379,7 +374,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -410,7 +405,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -440,7 +435,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim BirthPlace As New PESLib.Player.PlayerName
 
@@ -470,7 +465,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -502,7 +497,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -536,7 +531,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -567,7 +562,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -598,7 +593,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim BirthPlace As New PESLib.Player.PlayerName
 
@@ -628,7 +623,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -660,7 +655,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -694,7 +689,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -725,7 +720,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -756,7 +751,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim BirthPlace As New PESLib.Player.PlayerName
 
@@ -786,7 +781,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -818,7 +813,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -848,7 +843,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -877,7 +872,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -906,7 +901,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim BirthPlace As New PESLib.Player.PlayerName
 
@@ -936,7 +931,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -968,7 +963,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -1003,7 +998,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim Gendername As New PESLib.Player.PlayerName
 
@@ -1034,7 +1029,7 @@ Partial Public Class Form1
 
                     '//////////////////////////////////////////////////////////////
 
-                    Dim _test As Player.Player = New Player.Player(_byteCopyArray)
+                    Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
                     Dim UniformName As New PESLib.Player.PlayerName
 
@@ -1052,47 +1047,47 @@ Partial Public Class Form1
             '===================================
             '===================================
 
-            Dim bw0 As BinaryWriter
+            Dim bw As BinaryWriter
 
-            Dim z0 As Integer
-            Dim b0 As Byte
+            Dim team As Integer
+            Dim stadium As Byte
             ' CByte accepts whole numbers from 0 to 255. Empty or non-numeric text throws
             ' InvalidCastException and larger values throw OverflowException, both before the
             ' file is opened and before the chosen file is replaced.
-            b0 = CByte(TextBoxHomeStadium.Text)
+            stadium = CByte(TextBoxHomeStadium.Text)
             ' This opens the unpacked file, before it is packed again. FileMode.Open requires it
             ' to exist and keeps its length, so the write below replaces exactly one byte.
-            bw0 = New BinaryWriter(File.Open(Application.StartupPath & "/Temp/unnamed_11.bin.unzlib", FileMode.Open))
+            bw = New BinaryWriter(File.Open(Application.StartupPath & "/Temp/unnamed_11.bin.unzlib", FileMode.Open))
 
-            For z0 = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
+            For team = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
                 ' The home stadium byte sits at 1214 + index * 1140 from the start of the unpacked
                 ' data. For team 5 that is 1214 + 5700 = 6914. 1214 is 18 bytes past the 1196
                 ' window used in the blocks above.
-                bw0.BaseStream.Position = 1214 + (z0 * 1140)
-                bw0.Write(b0)
+                bw.BaseStream.Position = 1214 + (team * 1140)
+                bw.Write(stadium)
             Next
             ' Close flushes the written byte and releases the file handle.
-            bw0.Close()
+            bw.Close()
 
             'now start to zlib the unzlib file into bin file
-            Dim proc24 As New Process
+            Dim compress As New Process
             ' wenn der dos befehl in einem bestimmten Verzeichniss ausgeführt
             ' werden soll kann dies so angegeben werden.
-            proc24.StartInfo.WorkingDirectory = Application.StartupPath & "/Temp/"
+            compress.StartInfo.WorkingDirectory = Application.StartupPath & "/Temp/"
             ' This step runs whether or not any language box is checked. With none checked, the
             ' decompressed data goes back without any block having rewritten it.
-            proc24.StartInfo.FileName = "zlibtool.exe"
+            compress.StartInfo.FileName = "zlibtool.exe"
 
             ' Without -d the tool compresses. The rename below expects the output under the name
             ' unnamed_11.bin.unzlib.zlib.
-            proc24.StartInfo.Arguments = "unnamed_11.bin.unzlib"
+            compress.StartInfo.Arguments = "unnamed_11.bin.unzlib"
 
-            proc24.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            proc24.Start()
+            compress.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            compress.Start()
             ' das Programm wartet bis das Kommando beendet worden ist.
-            proc24.WaitForExit()
+            compress.WaitForExit()
             ' erst dann wird hier weitergemacht
-            proc24.Close()
+            compress.Close()
 
             '===================================
             '===================================
