@@ -137,9 +137,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -172,9 +172,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -208,9 +208,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -245,9 +245,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -310,9 +310,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -342,9 +342,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -376,9 +376,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -407,9 +407,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -467,9 +467,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -499,9 +499,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -533,9 +533,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -564,9 +564,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -625,9 +625,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -657,9 +657,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -691,9 +691,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -722,9 +722,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -783,9 +783,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -815,9 +815,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -845,9 +845,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -874,9 +874,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -933,9 +933,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
@@ -965,9 +965,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -1000,9 +1000,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim Gendername As New PESLib.Player.PlayerName
+                    Dim teamName As New PESLib.Player.PlayerName
 
-                    Gendername.Name = item.name
+                    teamName.Name = item.name
 
 
                     '//////////////////////////////////////////////////////////////
@@ -1031,9 +1031,9 @@ Partial Public Class Form1
 
                     Dim record As Player.Player = New Player.Player(_byteCopyArray)
 
-                    Dim UniformName As New PESLib.Player.PlayerName
+                    Dim shortName As New PESLib.Player.PlayerName
 
-                    UniformName.Name = item.shirtname
+                    shortName.Name = item.shirtname
 
 
                     '//////////////////////////////////////////////////////////////
